@@ -1,0 +1,283 @@
+Option Compare Text
+
+Imports App.Resources
+
+Partial Public Class InvoiceForm
+    Inherits Form
+
+    ''' <summary>
+    ''' Returns False as soon as any check fails, with nothing written. Returns True only after the
+    ''' header, the lines and any price updates have been saved.
+    ''' </summary>
+    Private Function ValidateAndSave() As Boolean
+        If Not (AppSettings.qw(SaleDatePicker.Value.Date)) Then
+            Return False
+        Else
+            CustomerRepository.aiu()
+            ItemGrid.EndEdit()
+            SumLineAmounts(True)
+            If CustomerIdButton.Tag.ToString = StringTable.GetString169() Or CustomerIdButton.Tag.ToString = StringTable.GetString109() Then
+                MsgBox(StringTable.GetString846(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+                CustomerIdButton.Focus()
+                Return False
+            End If
+
+            If Trim(SaleCodeBox.Text) = StringTable.GetString109() Then
+                MsgBox(StringTable.GetString847(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+                SaleCodeBox.Focus()
+                Return False
+            End If
+            If _rowCount = 0 Then
+                MsgBox(StringTable.GetString848(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+                ItemGrid.Focus()
+                Return False
+            End If
+
+            ' The check stops one row before _rowCount, while the save loop below goes up to
+            ' _rowCount - 1.
+            For i As Integer = 0 To _rowCount - 2 Step 1
+                If CDec(ItemGrid.Rows(i).Cells(StringTable.GetString721()).Value) = 0 Then
+                    ItemGrid.CurrentCell = ItemGrid.Rows(i).Cells(StringTable.GetString721())
+
+                    MsgBox(StringTable.GetString849(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+
+                    Return False
+                ElseIf CDec(ItemGrid.Rows(i).Cells(StringTable.GetString725()).Value) > CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value) Then
+                    ItemGrid.CurrentCell = ItemGrid.Rows(i).Cells(StringTable.GetString725())
+                    MsgBox(StringTable.GetString850(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+
+                    Return False
+                End If
+            Next i
+            If AdditionalDiscountBox.ciu > SubTotalBox.ciu Then
+                MsgBox(StringTable.GetString851(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
+                AdditionalDiscountBox.Focus()
+                Return False
+            End If
+            CustomerRepository.air()
+            CustomerRepository.aip()
+
+            Dim row As DataRow
+            Dim query As String = StringTable.GetString852()
+            _itemTable = CustomerRepository.aip(query)
+            ' Reuses the first row the query returns, otherwise builds a new one. Only the new row
+            ' is added to the table below, since a reused row already belongs to it.
+            If _itemTable.Rows.Count = 0 Then row = _itemTable.NewRow Else row = _itemTable.Rows(0)
+
+            row.Item(StringTable.GetString853()) = SaleCodeBox.Text
+            ' The date is stored as formatted text, not as a date value.
+            row.Item(StringTable.GetString854()) = Format(SaleDatePicker.Value, StringTable.GetString502())
+            row.Item(StringTable.GetString606()) = CInt(CustomerIdButton.Tag)
+            row.Item(StringTable.GetString855()) = CustomerRepository.air(CustomerNameBox.Text)
+            row.Item(StringTable.GetString856()) = CustomerRepository.air(DeliveryAddressBox.Text)
+            row.Item(StringTable.GetString587()) = DueDayBox.ciu
+            row.Item(StringTable.GetString857()) = SubTotalBox.ciu
+            row.Item(StringTable.GetString858()) = AdditionalDiscountBox.ciu
+            row.Item(StringTable.GetString859()) = SaleTotalBox.ciu
+            row.Item(StringTable.GetString567()) = VatBox.ciu
+
+            row.Item(StringTable.GetString860()) = TaxIncludedCheckBox.Checked
+            row.Item(StringTable.GetString861()) = SaleValueBox.ciu
+            row.Item(StringTable.GetString862()) = VatTotalBox.ciu
+
+            row.Item(StringTable.GetString863()) = SaleVatTotalBox.ciu
+            row.Item(StringTable.GetString864()) = SalesOrderTextBox.ciu
+            row.Item(StringTable.GetString560()) = CustomerRepository.air(SaleNoteBox.Text)
+            row.Item(StringTable.GetString865()) = CustomerRepository.air(TaxNoteBox.Text)
+            ' Only a newly created row needs adding here.
+            If _itemTable.Rows.Count = 0 Then
+                _itemTable.Rows.Add(row)
+            End If
+            CustomerRepository.ain(_itemTable)
+            _itemTable = CustomerRepository.aiq()
+            ' The record id is read back from row 0 after the header is saved. Every line row
+            ' below is keyed on it, so this must run before the lines are built.
+            _currentRecordId = _itemTable.Rows(0).Item(StringTable.GetString866()).ToString
+            CustomerRepository.aiq(StringTable.GetString867() + _currentRecordId)
+            query = StringTable.GetString868() & _currentRecordId
+            CustomerRepository.aip()
+            _itemTable = CustomerRepository.aip(query)
+            For i As Integer = 0 To _rowCount - 1 Step 1
+                row = _itemTable.NewRow
+                row.Item(StringTable.GetString866()) = _currentRecordId
+                ' The loop index is stored with each line, so lines keep their grid order.
+                row.Item(StringTable.GetString869()) = i
+                row.Item(StringTable.GetString589()) = ItemGrid.Rows(i).Cells(StringTable.GetString589()).Value
+                row.Item(StringTable.GetString720()) = ItemGrid.Rows(i).Cells(StringTable.GetString720()).Value
+                row.Item(StringTable.GetString721()) = ItemGrid.Rows(i).Cells(StringTable.GetString721()).Value
+                row.Item(StringTable.GetString723()) = ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value
+                row.Item(StringTable.GetString725()) = ItemGrid.Rows(i).Cells(StringTable.GetString725()).Value
+                row.Item(StringTable.GetString727()) = ItemGrid.Rows(i).Cells(StringTable.GetString727()).Value
+
+                _itemTable.Rows.Add(row)
+            Next i
+            CustomerRepository.ain(_itemTable)
+            CustomerRepository.ain(_connectionString, _currentUser, SaleCodeBox.Text, _customerPo, _labelSuffix)
+
+            ' Prices are written back to products only when this setting is on. This loop also
+            ' stops one row short of ItemGrid.Rows.Count.
+            If AppSettings.qr Then
+                For i As Integer = 0 To ItemGrid.Rows.Count - 2 Step 1
+                    ' CDec(...).ToString follows the current culture. The Replace changes that
+                    ' text before it is joined into the command string.
+                    CustomerRepository.aiq(StringTable.GetString870() + Replace(CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value).ToString, StringTable.GetString261(), StringTable.GetString341(), Compare:=CompareMethod.Text) & StringTable.GetString871() & ItemGrid.Rows(i).Cells(StringTable.GetString589()).Value.ToString)
+                Next i
+            End If
+            CustomerRepository.ais()
+
+        End If
+        Return True
+    End Function
+    Private Sub ExportReport(reportType As Byte)
+        Dim reportName As String
+        ' _isDirty is True once a save has succeeded, so later outputs skip saving again. Only
+        ' OnResetCacheClick and OnFormLoad set it back to False, which makes the next output save
+        ' first.
+        If Not _isDirty Then _isDirty = ValidateAndSave()
+        If _isDirty Then
+            Dim reportPath As String = StringTable.GetString109()
+            CustomerRepository.ahw = StringTable.GetString872()
+            reportName = StringTable.GetString873()
+            Select Case reportType
+                Case 0
+                    reportPath = Application.StartupPath & StringTable.GetString874()
+                Case 1
+                    reportPath = Application.StartupPath & StringTable.GetString875()
+            End Select
+            CustomerRepository.ain(reportPath, reportName, Nothing)
+        End If
+    End Sub
+    Private Sub OnExportSummaryClick(sender As Object, e As EventArgs)
+        ExportReport(0)
+    End Sub
+    Private Sub OnExportDetailClick(sender As Object, e As EventArgs)
+        ExportReport(1)
+    End Sub
+    Private Sub LoadView(viewIndex As Byte)
+        Dim reportName As String
+        If Not _isDirty Then _isDirty = ValidateAndSave()
+        If _isDirty Then
+            Dim reportPath As String = StringTable.GetString109()
+
+            CustomerRepository.ahw = StringTable.GetString876()
+            reportName = StringTable.GetString877()
+            Select Case viewIndex
+                Case 0
+                    reportPath = Application.StartupPath & StringTable.GetString878()
+                Case 1
+                    reportPath = Application.StartupPath & StringTable.GetString879()
+                Case 2
+                    reportPath = Application.StartupPath & StringTable.GetString880()
+                Case 3
+                    reportPath = Application.StartupPath & StringTable.GetString881()
+                Case 4
+                    reportPath = Application.StartupPath & StringTable.GetString882()
+                Case 5
+                    reportPath = Application.StartupPath & StringTable.GetString883()
+            End Select
+            ' The chosen view index is stored so that OnViewSelectionChanged reopens the same
+            ' layout.
+            ConfigStore.ake(StringTable.GetString884(), viewIndex.ToString)
+            CustomerRepository.ain(reportPath, reportName, Nothing)
+        End If
+    End Sub
+    Private Sub OnLoadView0Click(sender As Object, e As EventArgs)
+        LoadView(0)
+    End Sub
+    Private Sub OnLoadView1Click(sender As Object, e As EventArgs)
+        LoadView(1)
+    End Sub
+
+    Private Sub OnLoadView2Click(sender As Object, e As EventArgs)
+        LoadView(2)
+    End Sub
+
+    Private Sub OnLoadView3Click(sender As Object, e As EventArgs)
+        LoadView(3)
+    End Sub
+
+    Private Sub OnResetCacheClick(sender As Object, e As EventArgs)
+        _isDirty = False
+    End Sub
+
+    Private Sub OnLoadView4Click(sender As Object, e As EventArgs)
+        LoadView(4)
+    End Sub
+
+    Private Sub OnLoadView5Click(sender As Object, e As EventArgs)
+        LoadView(5)
+    End Sub
+
+    Private Sub OnExportTotalsClick(sender As Object, e As EventArgs)
+        If Not _isDirty Then _isDirty = ValidateAndSave()
+        If _isDirty Then
+            CustomerRepository.ahw = StringTable.GetString876()
+            Dim reportName As String = StringTable.GetString885()
+            CustomerRepository.ain(Application.StartupPath & StringTable.GetString886(), reportName, Nothing)
+        End If
+    End Sub
+    Private Sub OnViewSelectionChanged(sender As Object, e As EventArgs)
+
+        Dim savedView As String = ConfigStore.ake(StringTable.GetString884())
+        ' When nothing is stored, view 0 is used.
+        If savedView = StringTable.GetString109() Then
+            LoadView(0)
+        Else
+            ' CByte throws if the stored text is not a whole number from 0 to 255. Values above 5
+            ' fall through LoadView's Select with the initial path.
+            LoadView(CByte(savedView))
+        End If
+    End Sub
+
+    Private Sub OnRefreshLayout(sender As Object, e As EventArgs)
+        ' The form is rebuilt from scratch, so the load logic runs again and resets the fields it
+        ' sets, including _isDirty.
+        Me.Controls.Clear()
+        InitializeComponent()
+        OnFormLoad(sender, e)
+        RunCommandAsync(sender, e)
+        Me.Refresh()
+
+    End Sub
+
+    Private Sub OnBackupClick(sender As Object, e As EventArgs) Handles Me.Closed
+        CustomerRepository.aio()
+    End Sub
+
+    Private Async Sub RefreshDataAsync(needsDialog As Boolean)
+        ' The second check and the dialog run only when the first check fails and needsDialog is
+        ' True.
+        If Not (Await AsyncData.aja()) AndAlso needsDialog Then
+            If Not (Await AsyncData.aja(CustomerRepository.aho, CustomerRepository.aif)) Then
+                Dialogs.Dialogs.de().ShowDialog()
+                Dialogs.Dialogs.de().Dispose()
+            End If
+        End If
+    End Sub
+
+    Private Async Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
+        Await AsyncData.aja(CustomerRepository.aho, CustomerRepository.aif)
+        ' _isLoaded keeps this dialog to once per form instance.
+        If CustomerRepository.aif And Not _isLoaded Then
+            Dialogs.Dialogs.cp().ShowDialog()
+            Dialogs.Dialogs.cp().Dispose()
+            _isLoaded = True
+        End If
+        _currentUser = CustomerRepository.aio(_connectionString)
+        SelectNumber(_currentUser)
+        SaleNoteBox.Text = AppSettings.qq
+        VatBox.ciu = AppSettings.qn
+        TaxIncludedCheckBox.Checked = AppSettings.qs
+        ' Cleared after defaults are loaded, so the first print or export always validates and
+        ' saves.
+        _isDirty = False
+        ' The first-run help opens until this setting holds the StringTable.GetString169 value.
+        If ConfigStore.ake(StringTable.GetString168()) <> StringTable.GetString169() Then
+            HelpMenu.Select()
+            Dialogs.Dialogs.cw().ShowDialog()
+            Dialogs.Dialogs.cw().Dispose()
+            HelpMenu.ShowDropDown()
+            TutorialMenu.Select()
+        End If
+    End Sub
+End Class
