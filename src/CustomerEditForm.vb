@@ -79,7 +79,7 @@ Public Class CustomerEditForm
 
         CustomerRepository.SaveTable(table)
         table = CustomerRepository.GetSavedTable
-        Global.Dialogs.Dialogs.Current().SelectedId = table.Rows(0)(StringTable.GetString606()).ToString
+        My.Forms.CustomerListForm.SelectedCode = table.Rows(0)(StringTable.GetString606()).ToString
 
         SaveSucceeded = True
         Me.Close()

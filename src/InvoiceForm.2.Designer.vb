@@ -25,7 +25,7 @@ Partial Class InvoiceForm
     Friend WithEvents VatTotalBox As NumericTextBox
     Friend WithEvents SaleVatTotalBox As NumericTextBox
     Friend WithEvents AdditionalDiscountLabel As Label
-    Friend WithEvents Label11 As Label
+    Friend WithEvents TaxTotalLabel As Label
     Friend WithEvents VatRateLabel As Label
     Friend WithEvents VatTotalLabel As Label
     Friend WithEvents DiscountLabel As Label

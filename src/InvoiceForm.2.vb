@@ -18,7 +18,7 @@ Partial Public Class InvoiceForm
             ' number counts as free only when the query returns no rows.
             _query = StringTable.GetString826() & Replace(SaleCodeBox.Text, "'", "''") & StringTable.GetString475()
 
-            _itemTable = CustomerRepository.GetDataTable(_query)
+            _itemTable = CustomerRepository.GetTable(_query)
 
             If _itemTable.Rows.Count = 0 Then
                 found = True
@@ -36,14 +36,14 @@ Partial Public Class InvoiceForm
         End While
     End Sub
 
-    Private Sub ShowNumberMenu(sender As Object, e As MouseEventArgs)
+    Private Sub ShowNumberMenu(sender As Object, e As MouseEventArgs) Handles CodeFormatButton.MouseDown
         Dim query As String
         Dim i As Integer
         Dim numberMenu As New ContextMenuStrip
 
         query = StringTable.GetString142() & Replace(_connectionString, "'", "''") & StringTable.GetString828()
 
-        _itemTable = CustomerRepository.GetDataTable(query)
+        _itemTable = CustomerRepository.GetTable(query)
 
         For i = 0 To _itemTable.Rows.Count - 1
             Dim item As ToolStripItem = numberMenu.Items.Add(_itemTable.Rows(i)(StringTable.GetString113()).ToString() & StringTable.GetString829() & _itemTable.Rows(i)(StringTable.GetString115()).ToString())
@@ -68,6 +68,7 @@ Partial Public Class InvoiceForm
 
     Private Sub SelectNumber(selected As String)
         CustomerRepository.Process(_connectionString, selected, _customerName, _deliveryAddress, _dueDays, SaleDatePicker.Value, _customerPo, _labelSuffix, SaleCodeBox.Text)
+        FindNextNumber()
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -87,7 +88,7 @@ Partial Public Class InvoiceForm
             ShowOptionsDialog(sender, e)
         End If
 
-        GetAboutMenu().Text = StringTable.GetString835() & Application.ProductName
+        AboutMenu.Text = StringTable.GetString835() & Application.ProductName
 
         ' The flag is set when the system date is less than 5 days after today. If today is
         ' day 10, day 14 sets it and day 15 does not.
@@ -96,11 +97,11 @@ Partial Public Class InvoiceForm
         End If
 
         ' Each print entry appears only when its report file exists in the startup folder.
-        GetPrintDeliveryOrder2Menu().Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString836())
-        GetPrintCustom1Menu().Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString837())
-        GetPrintCustom2Menu().Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString838())
-        GetPrintCustom3Menu().Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString839())
-        GetPrintCustom4Menu().Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString840())
+        PrintDeliveryOrder2Menu.Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString836())
+        PrintCustom1Menu.Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString837())
+        PrintCustom2Menu.Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString838())
+        PrintCustom3Menu.Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString839())
+        PrintCustom4Menu.Visible = My.Computer.FileSystem.FileExists(Application.StartupPath & StringTable.GetString840())
 
         ItemGrid.AutoGenerateColumns = False
         ItemGrid.Columns(StringTable.GetString721()).DefaultCellStyle.Format = CustomerRepository.QuantityFormat
@@ -121,15 +122,15 @@ Partial Public Class InvoiceForm
         SaleValueBox.DisplayFormat = CustomerRepository.AmountFormat
         VatTotalBox.DisplayFormat = CustomerRepository.AmountFormat
         SaleVatTotalBox.DisplayFormat = CustomerRepository.AmountFormat
-        GetSalesOrderTextBox().DisplayFormat = CustomerRepository.AmountFormat
+        SalesOrderTextBox.DisplayFormat = CustomerRepository.AmountFormat
     End Sub
 
-    Private Sub ResetNumbering(sender As Object, e As EventArgs)
+    Private Sub ResetNumbering(sender As Object, e As EventArgs) Handles SaleDatePicker.ValueChanged
         CustomerRepository.Process(_customerName, _deliveryAddress, SaleDatePicker.Value, _customerPo, _labelSuffix, _dueDays, SaleCodeBox.Text)
         _isDirty = False
     End Sub
 
-    Private Sub EditSettings(sender As Object, e As EventArgs)
+    Private Sub EditSettings(sender As Object, e As EventArgs) Handles CustomerIdButton.Click
         My.Forms.CustomerListForm.SelectedCode = CStr(CustomerIdButton.Tag)
         My.Forms.CustomerListForm.PickMode = True
         My.Forms.CustomerListForm.ShowDialog()
@@ -145,7 +146,7 @@ Partial Public Class InvoiceForm
         My.Forms.CustomerListForm.Dispose()
     End Sub
 
-    Private Sub EditRowOnCellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub EditRowOnCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellClick
         Dim price As Decimal
         Dim category As String = StringTable.GetString109()
         Dim discount, discountAmount As Decimal
@@ -182,7 +183,7 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub DeleteRowOnKey(sender As Object, e As KeyEventArgs)
+    Private Sub DeleteRowOnKey(sender As Object, e As KeyEventArgs) Handles ItemGrid.KeyDown
         ' The uncommitted new row cannot be removed, so Delete is ignored there.
         If e.KeyCode = Keys.Delete AndAlso ItemGrid.CurrentRow.Index <> ItemGrid.NewRowIndex Then
             ItemGrid.Rows.Remove(ItemGrid.CurrentRow)
@@ -190,7 +191,7 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub ValidateCell(sender As Object, e As DataGridViewCellValidatingEventArgs)
+    Private Sub ValidateCell(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles ItemGrid.CellValidating
         Dim code As String
         Dim itemName As String = StringTable.GetString109()
         Dim unit As String = StringTable.GetString109()
@@ -225,7 +226,7 @@ Partial Public Class InvoiceForm
             ItemGrid(StringTable.GetString590(), ItemGrid.CurrentRow.Index).Value = itemName
             ItemGrid(StringTable.GetString720(), ItemGrid.CurrentRow.Index).Value = unit
             ' The quantity defaults to 1 only when empty. A quantity already typed is kept.
-            If IsDBNull(ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value) Then
+            If IsNothing(ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value) Then
                 ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value = 1
             End If
             ItemGrid(StringTable.GetString592(), ItemGrid.CurrentRow.Index).Value = category
@@ -235,11 +236,11 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub MarkCellEditing(sender As Object, e As DataGridViewCellCancelEventArgs)
+    Private Sub MarkCellEditing(sender As Object, e As DataGridViewCellCancelEventArgs) Handles ItemGrid.CellBeginEdit
         _isEditing = True
     End Sub
 
-    Private Sub FormatCellValue(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub FormatCellValue(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellEndEdit
         Dim columnName As String = ItemGrid.Columns(e.ColumnIndex).Name
 
         If columnName = StringTable.GetString721() Then
@@ -269,7 +270,7 @@ Partial Public Class InvoiceForm
         _isDirty = False
     End Sub
 
-    Private Sub PaintCenteredIcon(sender As Object, e As DataGridViewCellPaintingEventArgs)
+    Private Sub PaintCenteredIcon(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles ItemGrid.CellPainting
         ' Row −1 is the header, and only column 1 gets the icon.
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = 1 Then
             ' The default cell is painted first and the icon is drawn over it. Handled stops a
@@ -287,12 +288,12 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub RecalculateTotals(sender As Object, e As EventArgs)
+    Private Sub RecalculateTotals(sender As Object, e As EventArgs) Handles AdditionalDiscountBox.TextChanged
         SumLineAmounts(False)
         _isDirty = False
     End Sub
 
-    Private Sub ClampDiscountToMaximum(sender As Object, e As EventArgs)
+    Private Sub ClampDiscountToMaximum(sender As Object, e As EventArgs) Handles AdditionalDiscountBox.Leave
         ' The sale total is capped at the subtotal before the totals are recalculated.
         If SaleTotalBox.Amount > SubTotalBox.Amount Then
             SaleTotalBox.Amount = SubTotalBox.Amount
@@ -300,7 +301,7 @@ Partial Public Class InvoiceForm
         SumLineAmounts(False)
     End Sub
 
-    Private Sub ShowOptionsDialog(sender As Object, e As EventArgs)
+    Private Sub ShowOptionsDialog(sender As Object, e As EventArgs) Handles SettingsMenuItem.Click
         My.Forms.OptionsForm.ShowDialog()
         If My.Forms.OptionsForm.Saved Then
             ' Saved options rerun the whole load. Every step there therefore has to be safe to
@@ -310,38 +311,38 @@ Partial Public Class InvoiceForm
         My.Forms.OptionsForm.Dispose()
     End Sub
 
-    Private Sub ShowReportSettings(sender As Object, e As EventArgs)
+    Private Sub ShowReportSettings(sender As Object, e As EventArgs) Handles FormatCodeMenu.Click
         My.Forms.ReportSettingsForm.ReportKey = StringTable.GetString712()
         My.Forms.ReportSettingsForm.ReportTitle = StringTable.GetString842()
         My.Forms.ReportSettingsForm.ShowDialog()
         My.Forms.ReportSettingsForm.Dispose()
     End Sub
 
-    Private Sub ShowCustomerList(sender As Object, e As EventArgs)
+    Private Sub ShowCustomerList(sender As Object, e As EventArgs) Handles CustomerMenu.Click
         My.Forms.CustomerListForm.PickMode = False
         My.Forms.CustomerListForm.ShowDialog()
         My.Forms.CustomerListForm.Dispose()
     End Sub
 
-    Private Sub ShowItemEditor(sender As Object, e As EventArgs)
+    Private Sub ShowItemEditor(sender As Object, e As EventArgs) Handles ProductMenu.Click
         My.Forms.ItemListForm.PickMode = False
         My.Forms.ItemListForm.ShowDialog()
         My.Forms.ItemListForm.Dispose()
     End Sub
 
-    Private Sub EnableAdvancedOptions(sender As Object, e As EventArgs)
+    Private Sub EnableAdvancedOptions(sender As Object, e As EventArgs) Handles BackupMenu.Click
         My.Forms.MaintenanceForm.FullMode = True
         My.Forms.MaintenanceForm.ShowDialog()
         My.Forms.MaintenanceForm.Dispose()
     End Sub
 
-    Private Sub DisableAdvancedOptions(sender As Object, e As EventArgs)
+    Private Sub DisableAdvancedOptions(sender As Object, e As EventArgs) Handles RestoreMenu.Click
         My.Forms.MaintenanceForm.FullMode = False
         My.Forms.MaintenanceForm.ShowDialog()
         My.Forms.MaintenanceForm.Dispose()
     End Sub
 
-    Private Sub ConfirmAndResetApplication(sender As Object, e As EventArgs)
+    Private Sub ConfirmAndResetApplication(sender As Object, e As EventArgs) Handles ResetMenu.Click
         ' AndAlso asks the second question only after a Yes to the first, so both must be Yes.
         If MsgBox(StringTable.GetString843(), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, StringTable.GetString91()) = MsgBoxResult.Yes AndAlso MsgBox(StringTable.GetString844(), MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             My.Forms.MaintenanceForm.FullMode = True
@@ -356,62 +357,62 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub ShowHelpDialog(sender As Object, e As EventArgs)
+    Private Sub ShowHelpDialog(sender As Object, e As EventArgs) Handles TutorialMenu.Click
         My.Forms.HelpForm.ShowDialog()
         My.Forms.HelpForm.Dispose()
     End Sub
 
-    Private Sub ShowPrintDialog(sender As Object, e As EventArgs)
+    Private Sub ShowPrintDialog(sender As Object, e As EventArgs) Handles AboutMenu.Click
         My.Forms.PrintForm.ShowDialog()
         My.Forms.PrintForm.Dispose()
     End Sub
 
-    Private Sub ShowPreferences(sender As Object, e As EventArgs)
+    Private Sub ShowPreferences(sender As Object, e As EventArgs) Handles ContactUsMenu.Click
         My.Forms.PreferencesForm.ShowDialog()
         My.Forms.PreferencesForm.Dispose()
     End Sub
 
-    Private Sub RefreshAndReload(sender As Object, e As EventArgs)
+    Private Sub RefreshAndReload(sender As Object, e As EventArgs) Handles SpecialUpdateMenu.Click
         RefreshDataAsync(True)
     End Sub
 
-    Private Sub CloseForm(sender As Object, e As EventArgs)
+    Private Sub CloseForm(sender As Object, e As EventArgs) Handles ExitMenu.Click
         Close()
     End Sub
 
-    Private Sub OnTaxInputChanged(sender As Object, e As EventArgs)
+    Private Sub OnTaxInputChanged(sender As Object, e As EventArgs) Handles VatBox.TextChanged
         ComputeTaxAndTotals()
     End Sub
 
-    Private Sub OnTaxModeChanged(sender As Object, e As EventArgs)
+    Private Sub OnTaxModeChanged(sender As Object, e As EventArgs) Handles TaxIncludedCheckBox.CheckedChanged
         ComputeTaxAndTotals()
     End Sub
 
-    Private Sub ResetDirtyAfterTaxEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterTaxEdit(sender As Object, e As EventArgs) Handles TaxNoteBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterRateEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterRateEdit(sender As Object, e As EventArgs) Handles CustomerPoBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterTaxAmountEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterTaxAmountEdit(sender As Object, e As EventArgs) Handles SalesOrderTextBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterTotalEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterTotalEdit(sender As Object, e As EventArgs) Handles SaleCodeBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterSubtotalEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterSubtotalEdit(sender As Object, e As EventArgs) Handles DeliveryAddressBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterDateEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterDateEdit(sender As Object, e As EventArgs) Handles DueDayBox.TextChanged
         _isDirty = False
     End Sub
 
-    Private Sub ResetDirtyAfterNotesEdit(sender As Object, e As EventArgs)
+    Private Sub ResetDirtyAfterNotesEdit(sender As Object, e As EventArgs) Handles SaleNoteBox.TextChanged
         _isDirty = False
     End Sub
 

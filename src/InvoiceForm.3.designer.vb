@@ -1,8 +1,8 @@
 Partial Class InvoiceForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FileSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CodeFormatMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FormatCodeMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DatabaseMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BackupMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RestoreMenu As System.Windows.Forms.ToolStripMenuItem
@@ -17,8 +17,8 @@ Partial Class InvoiceForm
     Friend WithEvents ResetMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintDeliveryOrderMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintDeliveryOrder2Menu As Global.System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintSeparator1 As Global.System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents PrintSeparator2 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator2 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator3 As Global.System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PrintReceiptMenu As Global.System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintInvoiceMenu As Global.System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintInvoiceDiscountMenu As Global.System.Windows.Forms.ToolStripMenuItem
@@ -26,7 +26,7 @@ Partial Class InvoiceForm
     Friend WithEvents PrintCustom2Menu As Global.System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CustomerMenu As Global.System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ProductMenu As Global.System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ProductSeparator As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeparatorAfterRestore As Global.System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ProductIdColumn As Global.System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ButtonColumn As Global.System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents ProductCodeColumn As Global.System.Windows.Forms.DataGridViewTextBoxColumn
@@ -39,6 +39,6 @@ Partial Class InvoiceForm
     Friend WithEvents AmountColumn As Global.System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PrintCustom3Menu As Global.System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintCustom4Menu As Global.System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DpSoTextBox As NumericTextBox
+    Friend WithEvents SalesOrderTextBox As NumericTextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
 End Class

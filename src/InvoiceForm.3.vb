@@ -10,10 +10,10 @@ Partial Public Class InvoiceForm
     ''' header, the lines and any price updates have been saved.
     ''' </summary>
     Private Function ValidateAndSave() As Boolean
-        If Not (AppSettings.qw(SaleDatePicker.Value.Date)) Then
+        If Not (AppSettings.CheckDate(SaleDatePicker.Value.Date)) Then
             Return False
         Else
-            CustomerRepository.aiu()
+            CustomerRepository.Reset()
             ItemGrid.EndEdit()
             SumLineAmounts(True)
             If CustomerIdButton.Tag.ToString = StringTable.GetString169() Or CustomerIdButton.Tag.ToString = StringTable.GetString109() Then
@@ -33,9 +33,7 @@ Partial Public Class InvoiceForm
                 Return False
             End If
 
-            ' The check stops one row before _rowCount, while the save loop below goes up to
-            ' _rowCount - 1.
-            For i As Integer = 0 To _rowCount - 2 Step 1
+            For i As Integer = 0 To _rowCount - 1 Step 1
                 If CDec(ItemGrid.Rows(i).Cells(StringTable.GetString721()).Value) = 0 Then
                     ItemGrid.CurrentCell = ItemGrid.Rows(i).Cells(StringTable.GetString721())
 
@@ -49,17 +47,17 @@ Partial Public Class InvoiceForm
                     Return False
                 End If
             Next i
-            If AdditionalDiscountBox.ciu > SubTotalBox.ciu Then
+            If AdditionalDiscountBox.Amount > SubTotalBox.Amount Then
                 MsgBox(StringTable.GetString851(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
                 AdditionalDiscountBox.Focus()
                 Return False
             End If
-            CustomerRepository.air()
-            CustomerRepository.aip()
+            CustomerRepository.Reset()
+            CustomerRepository.Open()
 
             Dim row As DataRow
             Dim query As String = StringTable.GetString852()
-            _itemTable = CustomerRepository.aip(query)
+            _itemTable = CustomerRepository.GetTable(query)
             ' Reuses the first row the query returns, otherwise builds a new one. Only the new row
             ' is added to the table below, since a reused row already belongs to it.
             If _itemTable.Rows.Count = 0 Then row = _itemTable.NewRow Else row = _itemTable.Rows(0)
@@ -68,35 +66,35 @@ Partial Public Class InvoiceForm
             ' The date is stored as formatted text, not as a date value.
             row.Item(StringTable.GetString854()) = Format(SaleDatePicker.Value, StringTable.GetString502())
             row.Item(StringTable.GetString606()) = CInt(CustomerIdButton.Tag)
-            row.Item(StringTable.GetString855()) = CustomerRepository.air(CustomerNameBox.Text)
-            row.Item(StringTable.GetString856()) = CustomerRepository.air(DeliveryAddressBox.Text)
-            row.Item(StringTable.GetString587()) = DueDayBox.ciu
-            row.Item(StringTable.GetString857()) = SubTotalBox.ciu
-            row.Item(StringTable.GetString858()) = AdditionalDiscountBox.ciu
-            row.Item(StringTable.GetString859()) = SaleTotalBox.ciu
-            row.Item(StringTable.GetString567()) = VatBox.ciu
+            row.Item(StringTable.GetString855()) = CustomerRepository.ToDbValue(CustomerNameBox.Text)
+            row.Item(StringTable.GetString856()) = CustomerRepository.ToDbValue(DeliveryAddressBox.Text)
+            row.Item(StringTable.GetString587()) = DueDayBox.Amount
+            row.Item(StringTable.GetString857()) = SubTotalBox.Amount
+            row.Item(StringTable.GetString858()) = AdditionalDiscountBox.Amount
+            row.Item(StringTable.GetString859()) = SaleTotalBox.Amount
+            row.Item(StringTable.GetString567()) = VatBox.Amount
 
             row.Item(StringTable.GetString860()) = TaxIncludedCheckBox.Checked
-            row.Item(StringTable.GetString861()) = SaleValueBox.ciu
-            row.Item(StringTable.GetString862()) = VatTotalBox.ciu
+            row.Item(StringTable.GetString861()) = SaleValueBox.Amount
+            row.Item(StringTable.GetString862()) = VatTotalBox.Amount
 
-            row.Item(StringTable.GetString863()) = SaleVatTotalBox.ciu
-            row.Item(StringTable.GetString864()) = SalesOrderTextBox.ciu
-            row.Item(StringTable.GetString560()) = CustomerRepository.air(SaleNoteBox.Text)
-            row.Item(StringTable.GetString865()) = CustomerRepository.air(TaxNoteBox.Text)
+            row.Item(StringTable.GetString863()) = SaleVatTotalBox.Amount
+            row.Item(StringTable.GetString864()) = SalesOrderTextBox.Amount
+            row.Item(StringTable.GetString560()) = CustomerRepository.ToDbValue(SaleNoteBox.Text)
+            row.Item(StringTable.GetString865()) = CustomerRepository.ToDbValue(TaxNoteBox.Text)
             ' Only a newly created row needs adding here.
             If _itemTable.Rows.Count = 0 Then
                 _itemTable.Rows.Add(row)
             End If
-            CustomerRepository.ain(_itemTable)
-            _itemTable = CustomerRepository.aiq()
+            CustomerRepository.SaveTable(_itemTable)
+            _itemTable = CustomerRepository.GetSavedTable()
             ' The record id is read back from row 0 after the header is saved. Every line row
             ' below is keyed on it, so this must run before the lines are built.
             _currentRecordId = _itemTable.Rows(0).Item(StringTable.GetString866()).ToString
-            CustomerRepository.aiq(StringTable.GetString867() + _currentRecordId)
+            CustomerRepository.ExecuteSql(StringTable.GetString867() + _currentRecordId)
             query = StringTable.GetString868() & _currentRecordId
-            CustomerRepository.aip()
-            _itemTable = CustomerRepository.aip(query)
+            CustomerRepository.Open()
+            _itemTable = CustomerRepository.GetTable(query)
             For i As Integer = 0 To _rowCount - 1 Step 1
                 row = _itemTable.NewRow
                 row.Item(StringTable.GetString866()) = _currentRecordId
@@ -111,19 +109,19 @@ Partial Public Class InvoiceForm
 
                 _itemTable.Rows.Add(row)
             Next i
-            CustomerRepository.ain(_itemTable)
-            CustomerRepository.ain(_connectionString, _currentUser, SaleCodeBox.Text, _customerPo, _labelSuffix)
+            CustomerRepository.SaveTable(_itemTable)
+            CustomerRepository.SaveCounter(_connectionString, _currentUser, SaleCodeBox.Text, _customerPo, _labelSuffix)
 
             ' Prices are written back to products only when this setting is on. This loop also
             ' stops one row short of ItemGrid.Rows.Count.
-            If AppSettings.qr Then
+            If AppSettings.UpdatePrices Then
                 For i As Integer = 0 To ItemGrid.Rows.Count - 2 Step 1
                     ' CDec(...).ToString follows the current culture. The Replace changes that
                     ' text before it is joined into the command string.
-                    CustomerRepository.aiq(StringTable.GetString870() + Replace(CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value).ToString, StringTable.GetString261(), StringTable.GetString341(), Compare:=CompareMethod.Text) & StringTable.GetString871() & ItemGrid.Rows(i).Cells(StringTable.GetString589()).Value.ToString)
+                    CustomerRepository.ExecuteSql(StringTable.GetString870() + Replace(CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value).ToString, StringTable.GetString261(), StringTable.GetString341(), Compare:=CompareMethod.Text) & StringTable.GetString871() & ItemGrid.Rows(i).Cells(StringTable.GetString589()).Value.ToString)
                 Next i
             End If
-            CustomerRepository.ais()
+            CustomerRepository.Reset()
 
         End If
         Return True
@@ -136,7 +134,7 @@ Partial Public Class InvoiceForm
         If Not _isDirty Then _isDirty = ValidateAndSave()
         If _isDirty Then
             Dim reportPath As String = StringTable.GetString109()
-            CustomerRepository.ahw = StringTable.GetString872()
+            CustomerRepository.ReportQuery = StringTable.GetString872()
             reportName = StringTable.GetString873()
             Select Case reportType
                 Case 0
@@ -144,13 +142,13 @@ Partial Public Class InvoiceForm
                 Case 1
                     reportPath = Application.StartupPath & StringTable.GetString875()
             End Select
-            CustomerRepository.ain(reportPath, reportName, Nothing)
+            CustomerRepository.PrintReport(reportPath, reportName, Nothing)
         End If
     End Sub
-    Private Sub OnExportSummaryClick(sender As Object, e As EventArgs)
+    Private Sub OnExportSummaryClick(sender As Object, e As EventArgs) Handles PrintDeliveryOrderMenu.Click
         ExportReport(0)
     End Sub
-    Private Sub OnExportDetailClick(sender As Object, e As EventArgs)
+    Private Sub OnExportDetailClick(sender As Object, e As EventArgs) Handles PrintDeliveryOrder2Menu.Click
         ExportReport(1)
     End Sub
     Private Sub LoadView(viewIndex As Byte)
@@ -159,7 +157,7 @@ Partial Public Class InvoiceForm
         If _isDirty Then
             Dim reportPath As String = StringTable.GetString109()
 
-            CustomerRepository.ahw = StringTable.GetString876()
+            CustomerRepository.ReportQuery = StringTable.GetString876()
             reportName = StringTable.GetString877()
             Select Case viewIndex
                 Case 0
@@ -177,48 +175,48 @@ Partial Public Class InvoiceForm
             End Select
             ' The chosen view index is stored so that OnViewSelectionChanged reopens the same
             ' layout.
-            ConfigStore.ake(StringTable.GetString884(), viewIndex.ToString)
-            CustomerRepository.ain(reportPath, reportName, Nothing)
+            ConfigStore.Save(StringTable.GetString884(), viewIndex.ToString)
+            CustomerRepository.PrintReport(reportPath, reportName, Nothing)
         End If
     End Sub
-    Private Sub OnLoadView0Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView0Click(sender As Object, e As EventArgs) Handles PrintInvoiceMenu.Click
         LoadView(0)
     End Sub
-    Private Sub OnLoadView1Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView1Click(sender As Object, e As EventArgs) Handles PrintInvoiceDiscountMenu.Click
         LoadView(1)
     End Sub
 
-    Private Sub OnLoadView2Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView2Click(sender As Object, e As EventArgs) Handles PrintCustom1Menu.Click
         LoadView(2)
     End Sub
 
-    Private Sub OnLoadView3Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView3Click(sender As Object, e As EventArgs) Handles PrintCustom2Menu.Click
         LoadView(3)
     End Sub
 
-    Private Sub OnResetCacheClick(sender As Object, e As EventArgs)
+    Private Sub OnResetCacheClick(sender As Object, e As EventArgs) Handles PrintMenu.Click
         _isDirty = False
     End Sub
 
-    Private Sub OnLoadView4Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView4Click(sender As Object, e As EventArgs) Handles PrintCustom3Menu.Click
         LoadView(4)
     End Sub
 
-    Private Sub OnLoadView5Click(sender As Object, e As EventArgs)
+    Private Sub OnLoadView5Click(sender As Object, e As EventArgs) Handles PrintCustom4Menu.Click
         LoadView(5)
     End Sub
 
-    Private Sub OnExportTotalsClick(sender As Object, e As EventArgs)
+    Private Sub OnExportTotalsClick(sender As Object, e As EventArgs) Handles PrintReceiptMenu.Click
         If Not _isDirty Then _isDirty = ValidateAndSave()
         If _isDirty Then
-            CustomerRepository.ahw = StringTable.GetString876()
+            CustomerRepository.ReportQuery = StringTable.GetString876()
             Dim reportName As String = StringTable.GetString885()
-            CustomerRepository.ain(Application.StartupPath & StringTable.GetString886(), reportName, Nothing)
+            CustomerRepository.PrintReport(Application.StartupPath & StringTable.GetString886(), reportName, Nothing)
         End If
     End Sub
-    Private Sub OnViewSelectionChanged(sender As Object, e As EventArgs)
+    Private Sub OnViewSelectionChanged(sender As Object, e As EventArgs) Handles OkButton.Click
 
-        Dim savedView As String = ConfigStore.ake(StringTable.GetString884())
+        Dim savedView As String = ConfigStore.Load(StringTable.GetString884())
         ' When nothing is stored, view 0 is used.
         If savedView = StringTable.GetString109() Then
             LoadView(0)
@@ -229,7 +227,7 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub OnRefreshLayout(sender As Object, e As EventArgs)
+    Private Sub OnRefreshLayout(sender As Object, e As EventArgs) Handles NewButton.Click
         ' The form is rebuilt from scratch, so the load logic runs again and resets the fields it
         ' sets, including _isDirty.
         Me.Controls.Clear()
@@ -241,41 +239,41 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub OnBackupClick(sender As Object, e As EventArgs) Handles Me.Closed
-        CustomerRepository.aio()
+        CustomerRepository.Reset()
     End Sub
 
     Private Async Sub RefreshDataAsync(needsDialog As Boolean)
         ' The second check and the dialog run only when the first check fails and needsDialog is
         ' True.
-        If Not (Await AsyncData.aja()) AndAlso needsDialog Then
-            If Not (Await AsyncData.aja(CustomerRepository.aho, CustomerRepository.aif)) Then
-                Dialogs.Dialogs.de().ShowDialog()
-                Dialogs.Dialogs.de().Dispose()
+        If Not (Await AsyncData.CheckUpdateAsync()) AndAlso needsDialog Then
+            If Not (Await AsyncData.CheckUpdateAsync(CustomerRepository.UpdateAddress, CustomerRepository.UpdateAvailable)) Then
+                My.Forms.PrintForm.ShowDialog()
+                My.Forms.PrintForm.Dispose()
             End If
         End If
     End Sub
 
-    Private Async Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
-        Await AsyncData.aja(CustomerRepository.aho, CustomerRepository.aif)
+    Private Async Sub RunCommandAsync(sender As Object, e As EventArgs) Handles MyBase.Load
+        Await AsyncData.CheckUpdateAsync(CustomerRepository.UpdateAddress, CustomerRepository.UpdateAvailable)
         ' _isLoaded keeps this dialog to once per form instance.
-        If CustomerRepository.aif And Not _isLoaded Then
-            Dialogs.Dialogs.cp().ShowDialog()
-            Dialogs.Dialogs.cp().Dispose()
+        If CustomerRepository.UpdateAvailable And Not _isLoaded Then
+            My.Forms.PrintForm.ShowDialog()
+            My.Forms.PrintForm.Dispose()
             _isLoaded = True
         End If
-        _currentUser = CustomerRepository.aio(_connectionString)
+        _currentUser = CustomerRepository.DefaultFormatId(_connectionString)
         SelectNumber(_currentUser)
-        SaleNoteBox.Text = AppSettings.qq
-        VatBox.ciu = AppSettings.qn
-        TaxIncludedCheckBox.Checked = AppSettings.qs
+        SaleNoteBox.Text = AppSettings.DefaultNote
+        VatBox.Amount = AppSettings.DefaultVatRate
+        TaxIncludedCheckBox.Checked = AppSettings.VatIncluded
         ' Cleared after defaults are loaded, so the first print or export always validates and
         ' saves.
         _isDirty = False
         ' The first-run help opens until this setting holds the StringTable.GetString169 value.
-        If ConfigStore.ake(StringTable.GetString168()) <> StringTable.GetString169() Then
+        If ConfigStore.Load(StringTable.GetString168()) <> StringTable.GetString169() Then
             HelpMenu.Select()
-            Dialogs.Dialogs.cw().ShowDialog()
-            Dialogs.Dialogs.cw().Dispose()
+            My.Forms.HelpForm.ShowDialog()
+            My.Forms.HelpForm.Dispose()
             HelpMenu.ShowDropDown()
             TutorialMenu.Select()
         End If

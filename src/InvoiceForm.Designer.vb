@@ -606,7 +606,7 @@ Partial Class InvoiceForm
         'DueDayBox
         '
         Me.DueDayBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DueDayBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.DueDayBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.DueDayBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DueDayBox.ForeColor = System.Drawing.Color.Black
         Me.DueDayBox.Location = New System.Drawing.Point(726, 64)
@@ -648,7 +648,7 @@ Partial Class InvoiceForm
         'SaleValueBox
         '
         Me.SaleValueBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SaleValueBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.SaleValueBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SaleValueBox.Editable = False
         Me.SaleValueBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SaleValueBox.ForeColor = System.Drawing.Color.Black
@@ -662,7 +662,7 @@ Partial Class InvoiceForm
         'VatBox
         '
         Me.VatBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VatBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.VatBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.VatBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.VatBox.ForeColor = System.Drawing.Color.Black
         Me.VatBox.Location = New System.Drawing.Point(96, 58)
@@ -675,7 +675,7 @@ Partial Class InvoiceForm
         'VatTotalBox
         '
         Me.VatTotalBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.VatTotalBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.VatTotalBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.VatTotalBox.Editable = False
         Me.VatTotalBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.VatTotalBox.ForeColor = System.Drawing.Color.Black
@@ -965,7 +965,7 @@ Partial Class InvoiceForm
         'SalesOrderTextBox
         '
         Me.SalesOrderTextBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SalesOrderTextBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.SalesOrderTextBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SalesOrderTextBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SalesOrderTextBox.ForeColor = System.Drawing.Color.Black
         Me.SalesOrderTextBox.Location = New System.Drawing.Point(472, 499)
@@ -978,7 +978,7 @@ Partial Class InvoiceForm
         'SaleVatTotalBox
         '
         Me.SaleVatTotalBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SaleVatTotalBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.SaleVatTotalBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SaleVatTotalBox.Editable = False
         Me.SaleVatTotalBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SaleVatTotalBox.ForeColor = System.Drawing.Color.Black
@@ -992,7 +992,7 @@ Partial Class InvoiceForm
         'AdditionalDiscountBox
         '
         Me.AdditionalDiscountBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.AdditionalDiscountBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.AdditionalDiscountBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.AdditionalDiscountBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.AdditionalDiscountBox.ForeColor = System.Drawing.Color.Black
         Me.AdditionalDiscountBox.Location = New System.Drawing.Point(472, 445)
@@ -1005,7 +1005,7 @@ Partial Class InvoiceForm
         'SaleTotalBox
         '
         Me.SaleTotalBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SaleTotalBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.SaleTotalBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SaleTotalBox.Editable = False
         Me.SaleTotalBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SaleTotalBox.ForeColor = System.Drawing.Color.Black
@@ -1019,7 +1019,7 @@ Partial Class InvoiceForm
         'SubTotalBox
         '
         Me.SubTotalBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SubTotalBox.DecimalValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.SubTotalBox.Amount = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SubTotalBox.Editable = False
         Me.SubTotalBox.Font = New System.Drawing.Font(StringTable.GetString36(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SubTotalBox.ForeColor = System.Drawing.Color.Black

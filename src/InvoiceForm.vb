@@ -30,7 +30,7 @@ Partial Public Class InvoiceForm
     ''' given closes, and the process ends after that.
     ''' </summary>
     <System.STAThread()> Public Shared Sub Main()
-        System.Windows.Forms.Application.Run(e.Dialogs.dc())
+        System.Windows.Forms.Application.Run(My.Forms.InvoiceForm)
     End Sub
 
     'Required by the Windows Form Designer
