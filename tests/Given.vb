@@ -9,10 +9,9 @@ Friend Module Given
     ''' told otherwise.
     ''' </summary>
     Friend Sub NewUser(Optional tutorialSeen As Boolean = True)
-        Try
-            DeleteSetting(Application.ProductName)
-        Catch ex As ArgumentException
-        End Try
+        For Each key As String In {"DefaultNote", "DefaultVatRate", "VatIncluded", "UpdatePrices", "ShowNetPrice", "UpdateAddress", "SystemDate", StringTable.GetString168(), StringTable.GetString884()}
+            ConfigStore.Save(key, "")
+        Next
         ConfigStore.Save("DatabasePath", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".db"))
         If tutorialSeen Then ConfigStore.Save(StringTable.GetString168(), StringTable.GetString169())
         CustomerRepository.Process()
@@ -29,6 +28,13 @@ Friend Module Given
     End Function
 
     ''' <summary>
+    ''' The cell of a grid's column in the row where that column holds the value.
+    ''' </summary>
+    Friend Function Cell(grid As DataGridView, column As String, value As String) As DataGridViewCell
+        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(row) CStr(row.Cells(column).Value) = value).Cells(column)
+    End Function
+
+    ''' <summary>
     ''' The main window, shown as the program shows it.
     ''' </summary>
     Friend Function Invoice() As InvoiceForm
@@ -37,4 +43,37 @@ Friend Module Given
         Application.DoEvents()
         Return form
     End Function
+End Module
+
+''' <summary>
+''' Runs every test on one thread, where all the windows of the test run live.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+
+    Sub New()
+        Dim loopThread As New Threading.Thread(Sub()
+                                                   For Each item As Action In work.GetConsumingEnumerable()
+                                                       item()
+                                                   Next
+                                               End Sub) With {.IsBackground = True}
+        loopThread.SetApartmentState(Threading.ApartmentState.STA)
+        loopThread.Start()
+    End Sub
+
+    Friend Sub Run(test As Action)
+        Dim failure As Exception = Nothing
+        Using done As New Threading.ManualResetEventSlim
+            work.Add(Sub()
+                         Try
+                             test()
+                         Catch ex As Exception
+                             failure = ex
+                         End Try
+                         done.Set()
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
 End Module

@@ -1,13 +1,14 @@
 ''' <summary>
 ''' Works the windows that the program opens while a test runs. Each step waits on a timer tick
 ''' for its window and acts on it. A dialog left open, or a step whose window does not come,
-''' for five seconds is closed and noted in Failures.
+''' for five seconds is noted in Failures and the windows are closed.
 ''' </summary>
 Friend Class Robot
     Implements IDisposable
 
     Private ReadOnly steps As New Queue(Of Func(Of Boolean))
-    Private ReadOnly handled As New HashSet(Of Form)
+    Private posted As Boolean
+    Private candidate As Form
     Private WithEvents ticker As New Timer With {.Interval = 20}
     Private waitingSince As Date = Now
     Friend ReadOnly Messages As New List(Of String)
@@ -38,10 +39,19 @@ Friend Class Robot
 
     Private Function Expect(match As Func(Of Form, Boolean), act As Action(Of Form)) As Robot
         steps.Enqueue(Function()
-                          Dim window As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso match(f) AndAlso Not handled.Contains(f))
-                          If window Is Nothing Then Return False
-                          handled.Add(window)
-                          window.BeginInvoke(act, window)
+                          Dim window As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Enabled AndAlso match(f))
+                          ' A window is acted on once a second tick still finds it, after the loop
+                          ' of a dialog that has just closed has ended.
+                          If window Is Nothing OrElse window IsNot candidate Then
+                              candidate = window
+                              Return False
+                          End If
+                          candidate = Nothing
+                          posted = True
+                          window.BeginInvoke(New Action(Sub()
+                                                            posted = False
+                                                            act(window)
+                                                        End Sub))
                           Return True
                       End Function)
         Return Me
@@ -54,7 +64,7 @@ Friend Class Robot
     End Function
 
     Private Sub ticker_Tick(sender As Object, e As EventArgs) Handles ticker.Tick
-        If steps.Count > 0 AndAlso steps.Peek()() Then
+        If Not posted AndAlso steps.Count > 0 AndAlso steps.Peek()() Then
             steps.Dequeue()
             waitingSince = Now
         End If
@@ -67,6 +77,8 @@ Friend Class Robot
             If modal IsNot Nothing Then
                 Failures.Add("window left open: " & MessageText(modal))
                 modal.Close()
+            Else
+                Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(window) window.Close())
             End If
             waitingSince = Now
         End If
