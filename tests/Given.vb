@@ -35,6 +35,24 @@ Friend Module Given
     End Function
 
     ''' <summary>
+    ''' Clicks a cell of the grid, as the mouse does.
+    ''' </summary>
+    Friend Sub Click(grid As DataGridView, column As String, row As Integer)
+        grid.CurrentCell = grid(column, row)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
+    End Sub
+
+    ''' <summary>
+    ''' Types text into a cell of the grid and leaves it; True when the grid let the cell go.
+    ''' </summary>
+    Friend Function Type(grid As DataGridView, column As String, row As Integer, text As String) As Boolean
+        grid.CurrentCell = grid(column, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        Return grid.EndEdit()
+    End Function
+
+    ''' <summary>
     ''' The main window, shown as the program shows it.
     ''' </summary>
     Friend Function Invoice() As InvoiceForm
