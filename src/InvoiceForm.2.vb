@@ -238,6 +238,9 @@ Partial Public Class InvoiceForm
 
     Private Sub MarkCellEditing(sender As Object, e As DataGridViewCellCancelEventArgs) Handles ItemGrid.CellBeginEdit
         _isEditing = True
+        ' Mono's grid parses the edited text with the converter of the cell's value before
+        ' ValidateCell sees it, so a number is held as text while its cell is edited.
+        If TypeOf ItemGrid.CurrentCell.Value Is Decimal Then ItemGrid.CurrentCell.Value = CStr(ItemGrid.CurrentCell.Value)
     End Sub
 
     Private Sub FormatCellValue(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellEndEdit
