@@ -6,9 +6,10 @@
 Friend Module Given
     ''' <summary>
     ''' The settings of a new user with a new database file, who has seen the tutorial unless
-    ''' told otherwise.
+    ''' told otherwise, and no window left from an earlier test.
     ''' </summary>
     Friend Sub NewUser(Optional tutorialSeen As Boolean = True)
+        Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(window) window.Close())
         For Each key As String In {"DefaultNote", "DefaultVatRate", "VatIncluded", "UpdatePrices", "ShowNetPrice", "UpdateAddress", "SystemDate", StringTable.GetString168(), StringTable.GetString884()}
             ConfigStore.Save(key, "")
         Next
@@ -53,12 +54,18 @@ Friend Module Given
     End Function
 
     ''' <summary>
-    ''' The main window, shown as the program shows it.
+    ''' The main window, shown as the program shows it, with a line of a new product at each
+    ''' price.
     ''' </summary>
-    Friend Function Invoice() As InvoiceForm
+    Friend Function Invoice(ParamArray prices() As Decimal) As InvoiceForm
         Dim form As New InvoiceForm
         form.Show()
         Application.DoEvents()
+        For i As Integer = 0 To prices.Length - 1
+            Product("P" & i, "Item " & i, "pcs", prices(i))
+            form.ItemGrid.Rows.Add()
+            Type(form.ItemGrid, "ProductCode", i, "P" & i)
+        Next
         Return form
     End Function
 End Module

@@ -1,19 +1,9 @@
 Public Class TotalsTests
-    Private Shared Function Invoice(ParamArray prices() As Decimal) As InvoiceForm
-        Dim form As InvoiceForm = Given.Invoice()
-        For i As Integer = 0 To prices.Length - 1
-            Given.Product("P" & i, "Item " & i, "pcs", prices(i))
-            form.ItemGrid.Rows.Add()
-            Given.Type(form.ItemGrid, "ProductCode", i, "P" & i)
-        Next
-        Return form
-    End Function
-
     <Fact>
     Public Sub EditingALineRecomputesItsAmountAndTheTotals()
         Ui.Run(Sub()
                    Given.NewUser()
-                   Using form As InvoiceForm = Invoice(10D, 5D)
+                   Using form As InvoiceForm = Given.Invoice(10D, 5D)
                        Assert.True(Given.Type(form.ItemGrid, "Quantity", 0, "3"))
                        Assert.Equal("35.00", form.SubTotalBox.Text)
                        Assert.True(Given.Type(form.ItemGrid, "Discount", 0, "20%"))
@@ -29,7 +19,7 @@ Public Class TotalsTests
     Public Sub DeleteRemovesALineFromTheTotals()
         Ui.Run(Sub()
                    Given.NewUser()
-                   Using form As InvoiceForm = Invoice(10D, 5D)
+                   Using form As InvoiceForm = Given.Invoice(10D, 5D)
                        form.ItemGrid.CurrentCell = form.ItemGrid("Quantity", 0)
                        GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ItemGrid, {New KeyEventArgs(Keys.Delete)})
                        Assert.Equal({"P1", "5.00"}, {CStr(form.ItemGrid("ProductCode", 0).Value), form.SubTotalBox.Text})
@@ -41,7 +31,7 @@ Public Class TotalsTests
     Public Sub TheAdditionalDiscountComesOffAndVatIsAddedOrIncluded()
         Ui.Run(Sub()
                    Given.NewUser()
-                   Using form As InvoiceForm = Invoice(150D)
+                   Using form As InvoiceForm = Given.Invoice(150D)
                        form.AdditionalDiscountBox.Text = "30"
                        form.VatBox.Text = "20%"
                        Assert.Equal({"150.00", "120.00", "120.00", "24.00", "144.00"}, {form.SubTotalBox.Text, form.SaleTotalBox.Text, form.SaleValueBox.Text, form.VatTotalBox.Text, form.SaleVatTotalBox.Text})
