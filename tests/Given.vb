@@ -10,6 +10,7 @@ Friend Module Given
     ''' </summary>
     Friend Sub NewUser(Optional tutorialSeen As Boolean = True)
         Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(window) window.Close())
+        Application.DoEvents()
         For Each key As String In {"DefaultNote", "DefaultVatRate", "VatIncluded", "UpdatePrices", "ShowNetPrice", "UpdateAddress", "SystemDate", StringTable.GetString168(), StringTable.GetString884()}
             ConfigStore.Save(key, "")
         Next
