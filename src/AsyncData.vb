@@ -7,20 +7,19 @@ Public Module AsyncData
     End Function
 
     ''' <summary>
-    ''' Reads the update list at a file path or URL and sets available when it lists a newer
-    ''' version. True when the program is current; False when it is not or the list can't be read.
+    ''' Reads the update list at a file path or URL away from the window, and sets
+    ''' UpdateAvailable, the available passed in, to whether it lists a newer version. True when
+    ''' the program is current; False when it is not or the list can't be read.
     ''' </summary>
-    Public Function CheckUpdateAsync(address As String, ByRef available As Boolean) As Task(Of Boolean)
-        available = False
+    Public Async Function CheckUpdateAsync(address As String, available As Boolean) As Task(Of Boolean)
         Dim newest As Version
         Try
-            Dim list As String
-            If IO.File.Exists(address) Then list = IO.File.ReadAllText(address) Else list = New Net.WebClient().DownloadString(address)
-            newest = New Version(Trim(Split(list, vbLf)(0)))
+            newest = Await Task.Run(Function() New Version(Trim(Split(If(IO.File.Exists(address), IO.File.ReadAllText(address), New Net.WebClient().DownloadString(address)), vbLf)(0))))
         Catch ex As Exception
-            Return Task.FromResult(False)
+            CustomerRepository.UpdateAvailable = False
+            Return False
         End Try
-        available = newest > My.Application.Info.Version
-        Return Task.FromResult(Not available)
+        CustomerRepository.UpdateAvailable = newest > My.Application.Info.Version
+        Return Not CustomerRepository.UpdateAvailable
     End Function
 End Module

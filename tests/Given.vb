@@ -37,6 +37,17 @@ Friend Module Given
     End Function
 
     ''' <summary>
+    ''' Lets the program handle its messages until the condition holds, five seconds at most.
+    ''' </summary>
+    Friend Sub Wait(condition As Func(Of Boolean))
+        Dim deadline As Date = Now.AddSeconds(5)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop Until condition() OrElse Now > deadline
+    End Sub
+
+    ''' <summary>
     ''' Clicks a cell of the grid, as the mouse does.
     ''' </summary>
     Friend Sub Click(grid As DataGridView, column As String, row As Integer)
@@ -61,7 +72,7 @@ Friend Module Given
     Friend Function Invoice(ParamArray prices() As Decimal) As InvoiceForm
         Dim form As New InvoiceForm
         form.Show()
-        Application.DoEvents()
+        Wait(Function() form.SaleCodeBox.Text <> "")
         For i As Integer = 0 To prices.Length - 1
             Product("P" & i, "Item " & i, "pcs", prices(i))
             form.ItemGrid.Rows.Add()

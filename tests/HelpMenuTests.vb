@@ -70,6 +70,7 @@ Public Class HelpMenuTests
                        For Each majorStep As Integer In {0, 1, -1}
                            UpdateList(majorStep)
                            form.SpecialUpdateMenu.PerformClick()
+                           Given.Wait(Function() states.Count = If(majorStep < 0, 2, majorStep))
                        Next
                        robot.Finish()
                    End Using

@@ -27,6 +27,7 @@ Public Class OptionsTests
                        Assert.True(AppSettings.UpdatePrices)
                        Assert.Equal("/tmp/update.txt", CustomerRepository.UpdateAddress)
                        form.NewButton.PerformClick()
+                       Given.Wait(Function() form.SaleCodeBox.Text <> "")
                        Assert.Equal({"Thank you", "11%", "True"}, {form.SaleNoteBox.Text, form.VatBox.Text, CStr(form.TaxIncludedCheckBox.Checked)})
                    End Using
                End Sub)

@@ -30,6 +30,7 @@ Public Class PrintTests
                        Assert.Equal(2, CustomerRepository.GetTable("SELECT * FROM saleline").Rows.Count)
                        Assert.Equal("1", CStr(CustomerRepository.GetTable("SELECT Counter FROM codeformat").Rows(0)(0)))
                        form.NewButton.PerformClick()
+                       Given.Wait(Function() form.SaleCodeBox.Text <> "")
                        Assert.Equal({"INV/" & Format(Today, "yyMM") & "/0002", "1"}, {form.SaleCodeBox.Text, CStr(form.ItemGrid.RowCount)})
                    End Using
                End Sub)
