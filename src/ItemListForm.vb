@@ -13,7 +13,7 @@ Public Class ItemListForm
         productGrid.DataSource = products
         productGrid.Columns("ProductID").ReadOnly = True
         productGrid.ReadOnly = PickMode
-        productGrid.AllowUserToAddRows = Not PickMode
+        newButton.Visible = Not PickMode
         If PickMode Then okButton.Text = "Choose"
         For Each row As DataGridViewRow In productGrid.Rows
             If Not row.IsNewRow AndAlso row.Cells("ProductID").Value.ToString = ItemCode Then productGrid.CurrentCell = row.Cells("ProductCode")
@@ -35,6 +35,14 @@ Public Class ItemListForm
             CustomerRepository.SaveTable(products)
         End If
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Adds an empty product at the end of the list for the user to fill in.
+    ''' </summary>
+    Private Sub newButton_Click(sender As Object, e As EventArgs) Handles newButton.Click
+        products.Rows.Add(products.NewRow())
+        productGrid.CurrentCell = productGrid.Rows(productGrid.RowCount - 1).Cells("ProductCode")
     End Sub
 
     Private Sub productGrid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles productGrid.CellDoubleClick

@@ -17,6 +17,7 @@ Partial Class ReportSettingsForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.formatGrid = New System.Windows.Forms.DataGridView()
+        Me.newButton = New System.Windows.Forms.Button()
         Me.okButton = New System.Windows.Forms.Button()
         Me.closeButton = New System.Windows.Forms.Button()
         CType(Me.formatGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -24,12 +25,21 @@ Partial Class ReportSettingsForm
         '
         'formatGrid
         '
+        Me.formatGrid.AllowUserToAddRows = False
         Me.formatGrid.BackgroundColor = System.Drawing.Color.White
         Me.formatGrid.Location = New System.Drawing.Point(12, 12)
         Me.formatGrid.MultiSelect = False
         Me.formatGrid.Name = "formatGrid"
         Me.formatGrid.Size = New System.Drawing.Size(760, 300)
         Me.formatGrid.TabIndex = 0
+        '
+        'newButton
+        '
+        Me.newButton.Location = New System.Drawing.Point(12, 322)
+        Me.newButton.Name = "newButton"
+        Me.newButton.Size = New System.Drawing.Size(75, 25)
+        Me.newButton.TabIndex = 3
+        Me.newButton.Text = "New"
         '
         'okButton
         '
@@ -58,6 +68,7 @@ Partial Class ReportSettingsForm
         Me.CancelButton = Me.closeButton
         Me.ClientSize = New System.Drawing.Size(784, 359)
         Me.Controls.Add(Me.formatGrid)
+        Me.Controls.Add(Me.newButton)
         Me.Controls.Add(Me.okButton)
         Me.Controls.Add(Me.closeButton)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -72,6 +83,7 @@ Partial Class ReportSettingsForm
     End Sub
 
     Friend WithEvents formatGrid As DataGridView
+    Friend WithEvents newButton As Button
     Friend WithEvents okButton As Button
     Friend WithEvents closeButton As Button
 End Class

@@ -13,6 +13,14 @@ Public Class ReportSettingsForm
         formatGrid.Columns("DocKey").Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Adds an empty code format of the report's document key for the user to fill in.
+    ''' </summary>
+    Private Sub newButton_Click(sender As Object, e As EventArgs) Handles newButton.Click
+        formats.Rows.Add(formats.NewRow())
+        formatGrid.CurrentCell = formatGrid.Rows(formatGrid.RowCount - 1).Cells("FormatName")
+    End Sub
+
     Private Sub okButton_Click(sender As Object, e As EventArgs) Handles okButton.Click
         formatGrid.EndEdit()
         BindingContext(formats).EndCurrentEdit()

@@ -53,7 +53,10 @@ Public Class CodeFormatTests
                    Using form As InvoiceForm = Given.Invoice(), robot As New Robot
                        robot.OnWindow(Of ReportSettingsForm)(Sub(formats)
                                                                  title = formats.Text
-                                                                 CType(formats.formatGrid.DataSource, DataTable).Rows.Add(Nothing, Nothing, "Cash", "000", "'CS-'yyyy'-'", "/K")
+                                                                 formats.newButton.PerformClick()
+                                                                 Dim added As DataRow = CType(formats.formatGrid.CurrentRow.DataBoundItem, DataRowView).Row
+                                                                 added("FormatName") = "Cash"
+                                                                 added("Pattern") = "000"
                                                                  formats.okButton.PerformClick()
                                                              End Sub)
                        form.FormatCodeMenu.PerformClick()

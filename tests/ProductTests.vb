@@ -12,7 +12,8 @@ Public Class ProductTests
                        robot.OnWindow(Of ItemListForm)(Sub(list)
                                                            Dim products As DataTable = CType(list.productGrid.DataSource, DataTable)
                                                            products.Rows(0)("Price") = 12.5D
-                                                           products.Rows.Add(Nothing, "B2", "Beras", "sak", 50D, 0.1D, 5D)
+                                                           list.newButton.PerformClick()
+                                                           CType(list.productGrid.CurrentRow.DataBoundItem, DataRowView).Row.ItemArray = {Nothing, "B2", "Beras", "sak", 50D, 0.1D, 5D}
                                                            list.okButton.PerformClick()
                                                        End Sub)
                        form.ProductMenu.PerformClick()
