@@ -14,7 +14,11 @@ Public Module AsyncData
     Public Async Function CheckUpdateAsync(address As String, available As Boolean) As Task(Of Boolean)
         Dim newest As Version
         Try
-            newest = Await Task.Run(Function() New Version(Trim(Split(If(IO.File.Exists(address), IO.File.ReadAllText(address), New Net.WebClient().DownloadString(address)), vbLf)(0))))
+            newest = Await Task.Run(Function()
+                                        Dim list As String
+                                        If IO.File.Exists(address) Then list = IO.File.ReadAllText(address) Else list = New Net.WebClient().DownloadString(address)
+                                        Return New Version(Trim(Split(list, vbLf)(0)))
+                                    End Function)
         Catch ex As Exception
             CustomerRepository.UpdateAvailable = False
             Return False
