@@ -16,7 +16,7 @@ Public Class ItemListForm
         newButton.Visible = Not PickMode
         If PickMode Then okButton.Text = "Choose"
         For Each row As DataGridViewRow In productGrid.Rows
-            If Not row.IsNewRow AndAlso row.Cells("ProductID").Value.ToString = ItemCode Then productGrid.CurrentCell = row.Cells("ProductCode")
+            If row.Cells("ProductID").Value.ToString = ItemCode Then productGrid.CurrentCell = row.Cells("ProductCode")
         Next
     End Sub
 
@@ -49,7 +49,7 @@ Public Class ItemListForm
         If PickMode Then okButton.PerformClick()
     End Sub
 
-    Private Sub cancelButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
+    Private Sub closeButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
         Me.Close()
     End Sub
 End Class

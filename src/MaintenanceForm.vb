@@ -20,7 +20,7 @@ Public Class MaintenanceForm
         Me.Close()
     End Sub
 
-    Private Sub cancelButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
+    Private Sub closeButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
         Me.Close()
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class ReportSettingsForm
         Me.Close()
     End Sub
 
-    Private Sub cancelButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
+    Private Sub closeButton_Click(sender As Object, e As EventArgs) Handles closeButton.Click
         Me.Close()
     End Sub
 End Class
