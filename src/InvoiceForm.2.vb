@@ -244,28 +244,35 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub FormatCellValue(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellEndEdit
+        ' Mono commits a row typed into the new row only after this event, so such a row is
+        ' formatted once, when it has been committed. A row still uncommitted or gone by then
+        ' is left alone.
+        If e.RowIndex >= ItemGrid.RowCount OrElse ItemGrid.Rows(e.RowIndex).IsNewRow Then
+            If sender Is ItemGrid Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf FormatCellValue), Nothing, e)
+            Return
+        End If
         Dim columnName As String = ItemGrid.Columns(e.ColumnIndex).Name
 
         If columnName = StringTable.GetString721() Then
-            ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value)
+            ItemGrid(StringTable.GetString721(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString721(), e.RowIndex).Value)
         ElseIf columnName = StringTable.GetString723() Then
-            ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value)
+            ItemGrid(StringTable.GetString723(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString723(), e.RowIndex).Value)
         ElseIf columnName = StringTable.GetString725() Then
-            If IsNumeric(ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value) Then
-                ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value)
+            If IsNumeric(ItemGrid(StringTable.GetString725(), e.RowIndex).Value) Then
+                ItemGrid(StringTable.GetString725(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)
             Else
                 ' The discount column may hold a value that only passed validation after its
                 ' last character was dropped. Such a value is converted here, not by CDec.
-                ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value = CustomerRepository.Process(ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value)
+                ItemGrid(StringTable.GetString725(), e.RowIndex).Value = CustomerRepository.Process(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)
             End If
             ' The discount amount is the price times the rate. A price of 10 at 0.2 gives 2.
-            ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value) * CDec(ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value)
+            ItemGrid(StringTable.GetString727(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString723(), e.RowIndex).Value) * CDec(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)
         ElseIf columnName = StringTable.GetString727() Then
-            ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value)
+            ItemGrid(StringTable.GetString727(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString727(), e.RowIndex).Value)
         End If
 
         ' The line amount is quantity times the discounted price. 3 × (10 − 2) = 24.
-        ItemGrid(StringTable.GetString728(), ItemGrid.CurrentRow.Index).Value = CDec(ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value) * (CDec(ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value) - CDec(ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value))
+        ItemGrid(StringTable.GetString728(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString721(), e.RowIndex).Value) * (CDec(ItemGrid(StringTable.GetString723(), e.RowIndex).Value) - CDec(ItemGrid(StringTable.GetString727(), e.RowIndex).Value))
         SumLineAmounts(True)
         ' This closes the edit that MarkCellEditing opened, so later validation skips the name
         ' lookup.

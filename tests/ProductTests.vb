@@ -57,4 +57,20 @@ Public Class ProductTests
                    End Using
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ACodeTypedIntoTheNewRowGetsItsAmountWhenEnterLeavesIt()
+        Ui.Run(Sub()
+                   Given.NewUser()
+                   Given.Product("P1", "Item", "pcs", 2500D)
+                   Using form As InvoiceForm = Given.Invoice()
+                       form.ItemGrid.CurrentCell = form.ItemGrid("ProductCode", 0)
+                       form.ItemGrid.BeginEdit(True)
+                       form.ItemGrid.EditingControl.Text = "P1"
+                       GetType(DataGridView).GetMethod("ProcessDataGridViewKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ItemGrid, {New KeyEventArgs(Keys.Enter)})
+                       Given.Wait(Function() form.SubTotalBox.Text <> "0.00")
+                       Assert.Equal({"P1", "2500", "2,500.00"}, {CStr(form.ItemGrid("ProductCode", 0).Value), CStr(form.ItemGrid("Amount", 0).Value), form.SubTotalBox.Text})
+                   End Using
+               End Sub)
+    End Sub
 End Class
