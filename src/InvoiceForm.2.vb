@@ -40,6 +40,8 @@ Partial Public Class InvoiceForm
         Dim query As String
         Dim i As Integer
         Dim numberMenu As New ContextMenuStrip
+        ' The menu is disposed once it has closed and its click has been handled.
+        AddHandler numberMenu.Closed, Sub() BeginInvoke(New MethodInvoker(AddressOf numberMenu.Dispose))
 
         query = StringTable.GetString142() & Replace(_connectionString, "'", "''") & StringTable.GetString828()
 
@@ -204,7 +206,7 @@ Partial Public Class InvoiceForm
                 If ItemGrid.Columns(e.ColumnIndex).Name = StringTable.GetString725() Then
                     ' The discount column also accepts a value that becomes numeric once its
                     ' last character is removed. FormatCellValue converts it later.
-                    If Not IsNumeric(Strings.Left(e.FormattedValue.ToString(), e.FormattedValue.ToString().Length - 1)) Then
+                    If Not IsNumeric(Strings.Left(e.FormattedValue.ToString(), Math.Max(0, e.FormattedValue.ToString().Length - 1))) Then
                         e.Cancel = True
                         Return
                     End If
@@ -304,9 +306,9 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub ClampDiscountToMaximum(sender As Object, e As EventArgs) Handles AdditionalDiscountBox.Leave
-        ' The sale total is capped at the subtotal before the totals are recalculated.
-        If SaleTotalBox.Amount > SubTotalBox.Amount Then
-            SaleTotalBox.Amount = SubTotalBox.Amount
+        ' The discount is capped at the subtotal before the totals are recalculated.
+        If AdditionalDiscountBox.Amount > SubTotalBox.Amount Then
+            AdditionalDiscountBox.Amount = SubTotalBox.Amount
         End If
         SumLineAmounts(False)
     End Sub

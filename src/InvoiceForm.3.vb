@@ -40,7 +40,7 @@ Partial Public Class InvoiceForm
                     MsgBox(StringTable.GetString849(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
 
                     Return False
-                ElseIf CDec(ItemGrid.Rows(i).Cells(StringTable.GetString725()).Value) > CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value) Then
+                ElseIf CDec(ItemGrid.Rows(i).Cells(StringTable.GetString727()).Value) > CDec(ItemGrid.Rows(i).Cells(StringTable.GetString723()).Value) Then
                     ItemGrid.CurrentCell = ItemGrid.Rows(i).Cells(StringTable.GetString725())
                     MsgBox(StringTable.GetString850(), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, StringTable.GetString94())
 
@@ -229,8 +229,12 @@ Partial Public Class InvoiceForm
 
     Private Sub OnRefreshLayout(sender As Object, e As EventArgs) Handles NewButton.Click
         ' The form is rebuilt from scratch, so the load logic runs again and resets the fields it
-        ' sets, including _isDirty.
+        ' sets, including _isDirty. The controls taken off are disposed.
+        Dim oldControls As Control() = Me.Controls.Cast(Of Control)().ToArray()
         Me.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            oldControl.Dispose()
+        Next
         InitializeComponent()
         OnFormLoad(sender, e)
         RunCommandAsync(sender, e)

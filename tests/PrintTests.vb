@@ -56,9 +56,9 @@ Public Class PrintTests
                        Given.Type(form.ItemGrid, "Quantity", 1, "0")
                        form.PrintInvoiceMenu.PerformClick()
                        Given.Type(form.ItemGrid, "Quantity", 1, "1")
-                       form.ItemGrid("Discount", 0).Value = 11D
+                       form.ItemGrid("DiscountAmount", 0).Value = 11D
                        form.PrintInvoiceMenu.PerformClick()
-                       form.ItemGrid("Discount", 0).Value = 0D
+                       form.ItemGrid("DiscountAmount", 0).Value = 0D
                        form.AdditionalDiscountBox.Text = "16"
                        form.PrintInvoiceMenu.PerformClick()
                        form.ItemGrid.Rows.Clear()
