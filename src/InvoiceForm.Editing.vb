@@ -13,7 +13,7 @@ Partial Public Class InvoiceForm
             ' Builds a candidate number from the prefix, the counter plus one formatted with
             ' the pattern, and the suffix. With a pattern such as 0000 and a counter of 41,
             ' the middle part is 0042.
-            SaleCodeBox.Text = _customerPo & Format(_dueDays + 1, _deliveryAddress) & _labelSuffix
+            SaleCodeBox.Text = _codePrefix & Format(_counter + 1, _numberPattern) & _codeSuffix
             ' Single quotes are doubled so the code can sit inside the SQL string literal. The
             ' number counts as free only when the query returns no rows.
             _query = StringTable.GetString826() & Replace(SaleCodeBox.Text, "'", "''") & StringTable.GetString475()
@@ -23,10 +23,10 @@ Partial Public Class InvoiceForm
             If _itemTable.Rows.Count = 0 Then
                 found = True
             Else
-                _dueDays += 1
+                _counter += 1
                 attempts += 1
 
-                ' Gives up after 11 taken candidates. _dueDays is left advanced by 11, so the
+                ' Gives up after 11 taken candidates. _counter is left advanced by 11, so the
                 ' next call starts from there.
                 If attempts > 10 Then
                     MsgBox(StringTable.GetString827(), MsgBoxStyle.Information, StringTable.GetString94())
@@ -43,7 +43,7 @@ Partial Public Class InvoiceForm
         ' The menu is disposed once it has closed and its click has been handled.
         AddHandler numberMenu.Closed, Sub() BeginInvoke(New MethodInvoker(AddressOf numberMenu.Dispose))
 
-        query = StringTable.GetString142() & Replace(_connectionString, "'", "''") & StringTable.GetString828()
+        query = StringTable.GetString142() & Replace(_documentKey, "'", "''") & StringTable.GetString828()
 
         _itemTable = CustomerRepository.GetTable(query)
 
@@ -63,18 +63,18 @@ Partial Public Class InvoiceForm
     Private Sub OnNumberMenuItemClicked(sender As Object, e As EventArgs)
         ' DirectCast holds because Items.Add with a string creates a ToolStripMenuItem.
         Dim menuItem As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-        _currentUser = menuItem.Tag.ToString()
+        _formatId = menuItem.Tag.ToString()
 
-        SelectNumber(_currentUser)
+        SelectNumber(_formatId)
     End Sub
 
     Private Sub SelectNumber(selected As String)
-        CustomerRepository.Process(_connectionString, selected, _customerName, _deliveryAddress, _dueDays, SaleDatePicker.Value, _customerPo, _labelSuffix, SaleCodeBox.Text)
+        CustomerRepository.Process(_documentKey, selected, _prefixTemplate, _numberPattern, _counter, SaleDatePicker.Value, _codePrefix, _codeSuffix, SaleCodeBox.Text)
         FindNextNumber()
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
-        RefreshDataAsync(False)
+        CheckForUpdateAsync(False)
         CustomerRepository.VersionText = StringTable.GetString830() & My.Application.Info.Version.ToString()
         CustomerRepository.Process()
 
@@ -128,11 +128,11 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub ResetNumbering(sender As Object, e As EventArgs) Handles SaleDatePicker.ValueChanged
-        CustomerRepository.Process(_customerName, _deliveryAddress, SaleDatePicker.Value, _customerPo, _labelSuffix, _dueDays, SaleCodeBox.Text)
-        _isDirty = False
+        CustomerRepository.Process(_prefixTemplate, _numberPattern, SaleDatePicker.Value, _codePrefix, _codeSuffix, _counter, SaleCodeBox.Text)
+        _isSaved = False
     End Sub
 
-    Private Sub EditSettings(sender As Object, e As EventArgs) Handles CustomerIdButton.Click
+    Private Sub PickCustomer(sender As Object, e As EventArgs) Handles CustomerIdButton.Click
         My.Forms.CustomerListForm.SelectedCode = CStr(CustomerIdButton.Tag)
         My.Forms.CustomerListForm.PickMode = True
         My.Forms.CustomerListForm.ShowDialog()
@@ -141,7 +141,7 @@ Partial Public Class InvoiceForm
         If My.Forms.CustomerListForm.SelectedCode <> StringTable.GetString169() Then
             CustomerIdButton.Tag = My.Forms.CustomerListForm.SelectedCode
             AppSettings.Lookup(My.Forms.CustomerListForm.SelectedCode, CustomerNameBox.Text, DeliveryAddressBox.Text, StringTable.GetString109(), DueDayBox.Amount)
-            _isDirty = False
+            _isSaved = False
         End If
         ' Disposing resets the default instance, so PickMode and SelectedCode start fresh on
         ' the next open.
@@ -279,7 +279,7 @@ Partial Public Class InvoiceForm
         ' This closes the edit that MarkCellEditing opened, so later validation skips the name
         ' lookup.
         _isEditing = False
-        _isDirty = False
+        _isSaved = False
     End Sub
 
     Private Sub PaintCenteredIcon(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles ItemGrid.CellPainting
@@ -302,7 +302,7 @@ Partial Public Class InvoiceForm
 
     Private Sub RecalculateTotals(sender As Object, e As EventArgs) Handles AdditionalDiscountBox.TextChanged
         SumLineAmounts(False)
-        _isDirty = False
+        _isSaved = False
     End Sub
 
     Private Sub ClampDiscountToMaximum(sender As Object, e As EventArgs) Handles AdditionalDiscountBox.Leave
@@ -342,13 +342,13 @@ Partial Public Class InvoiceForm
         My.Forms.ItemListForm.Dispose()
     End Sub
 
-    Private Sub EnableAdvancedOptions(sender As Object, e As EventArgs) Handles BackupMenu.Click
+    Private Sub ShowBackup(sender As Object, e As EventArgs) Handles BackupMenu.Click
         My.Forms.MaintenanceForm.FullMode = True
         My.Forms.MaintenanceForm.ShowDialog()
         My.Forms.MaintenanceForm.Dispose()
     End Sub
 
-    Private Sub DisableAdvancedOptions(sender As Object, e As EventArgs) Handles RestoreMenu.Click
+    Private Sub ShowRestore(sender As Object, e As EventArgs) Handles RestoreMenu.Click
         My.Forms.MaintenanceForm.FullMode = False
         My.Forms.MaintenanceForm.ShowDialog()
         My.Forms.MaintenanceForm.Dispose()
@@ -374,18 +374,18 @@ Partial Public Class InvoiceForm
         My.Forms.HelpForm.Dispose()
     End Sub
 
-    Private Sub ShowPrintDialog(sender As Object, e As EventArgs) Handles AboutMenu.Click
+    Private Sub ShowAboutDialog(sender As Object, e As EventArgs) Handles AboutMenu.Click
         My.Forms.PrintForm.ShowDialog()
         My.Forms.PrintForm.Dispose()
     End Sub
 
-    Private Sub ShowPreferences(sender As Object, e As EventArgs) Handles ContactUsMenu.Click
+    Private Sub ShowContactDialog(sender As Object, e As EventArgs) Handles ContactUsMenu.Click
         My.Forms.PreferencesForm.ShowDialog()
         My.Forms.PreferencesForm.Dispose()
     End Sub
 
-    Private Sub RefreshAndReload(sender As Object, e As EventArgs) Handles SpecialUpdateMenu.Click
-        RefreshDataAsync(True)
+    Private Sub ShowUpdateCheck(sender As Object, e As EventArgs) Handles SpecialUpdateMenu.Click
+        CheckForUpdateAsync(True)
     End Sub
 
     Private Sub CloseForm(sender As Object, e As EventArgs) Handles ExitMenu.Click
@@ -400,32 +400,32 @@ Partial Public Class InvoiceForm
         ComputeTaxAndTotals()
     End Sub
 
-    Private Sub ResetDirtyAfterTaxEdit(sender As Object, e As EventArgs) Handles TaxNoteBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterTaxNoteEdit(sender As Object, e As EventArgs) Handles TaxNoteBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterRateEdit(sender As Object, e As EventArgs) Handles CustomerPoBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterCustomerPoEdit(sender As Object, e As EventArgs) Handles CustomerPoBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterTaxAmountEdit(sender As Object, e As EventArgs) Handles SalesOrderTextBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterSalesOrderEdit(sender As Object, e As EventArgs) Handles SalesOrderTextBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterTotalEdit(sender As Object, e As EventArgs) Handles SaleCodeBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterSaleCodeEdit(sender As Object, e As EventArgs) Handles SaleCodeBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterSubtotalEdit(sender As Object, e As EventArgs) Handles DeliveryAddressBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterDeliveryAddressEdit(sender As Object, e As EventArgs) Handles DeliveryAddressBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterDateEdit(sender As Object, e As EventArgs) Handles DueDayBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterDueDaysEdit(sender As Object, e As EventArgs) Handles DueDayBox.TextChanged
+        _isSaved = False
     End Sub
 
-    Private Sub ResetDirtyAfterNotesEdit(sender As Object, e As EventArgs) Handles SaleNoteBox.TextChanged
-        _isDirty = False
+    Private Sub ClearSavedAfterNoteEdit(sender As Object, e As EventArgs) Handles SaleNoteBox.TextChanged
+        _isSaved = False
     End Sub
 
     Private Sub SumLineAmounts(refreshTotal As Boolean)
@@ -468,7 +468,7 @@ Partial Public Class InvoiceForm
             SaleVatTotalBox.Amount = SaleTotalBox.Amount + VatTotalBox.Amount
         End If
 
-        _isDirty = False
+        _isSaved = False
     End Sub
 
 End Class

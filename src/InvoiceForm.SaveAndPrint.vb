@@ -110,7 +110,7 @@ Partial Public Class InvoiceForm
                 _itemTable.Rows.Add(row)
             Next i
             CustomerRepository.SaveTable(_itemTable)
-            CustomerRepository.SaveCounter(_connectionString, _currentUser, SaleCodeBox.Text, _customerPo, _labelSuffix)
+            CustomerRepository.SaveCounter(_documentKey, _formatId, SaleCodeBox.Text, _codePrefix, _codeSuffix)
 
             ' Prices are written back to products only when this setting is on. This loop also
             ' stops one row short of ItemGrid.Rows.Count.
@@ -128,11 +128,11 @@ Partial Public Class InvoiceForm
     End Function
     Private Sub ExportReport(reportType As Byte)
         Dim reportName As String
-        ' _isDirty is True once a save has succeeded, so later outputs skip saving again. Only
-        ' OnResetCacheClick and OnFormLoad set it back to False, which makes the next output save
+        ' _isSaved is True once a save has succeeded, so later outputs skip saving again. An edit,
+        ' OnPrintMenuClick or a new invoice sets it back to False, which makes the next output save
         ' first.
-        If Not _isDirty Then _isDirty = ValidateAndSave()
-        If _isDirty Then
+        If Not _isSaved Then _isSaved = ValidateAndSave()
+        If _isSaved Then
             Dim reportPath As String = StringTable.GetString109()
             CustomerRepository.ReportQuery = StringTable.GetString872()
             reportName = StringTable.GetString873()
@@ -145,16 +145,16 @@ Partial Public Class InvoiceForm
             CustomerRepository.PrintReport(reportPath, reportName, Nothing)
         End If
     End Sub
-    Private Sub OnExportSummaryClick(sender As Object, e As EventArgs) Handles PrintDeliveryOrderMenu.Click
+    Private Sub OnPrintDeliveryOrderClick(sender As Object, e As EventArgs) Handles PrintDeliveryOrderMenu.Click
         ExportReport(0)
     End Sub
-    Private Sub OnExportDetailClick(sender As Object, e As EventArgs) Handles PrintDeliveryOrder2Menu.Click
+    Private Sub OnPrintDeliveryOrder2Click(sender As Object, e As EventArgs) Handles PrintDeliveryOrder2Menu.Click
         ExportReport(1)
     End Sub
     Private Sub LoadView(viewIndex As Byte)
         Dim reportName As String
-        If Not _isDirty Then _isDirty = ValidateAndSave()
-        If _isDirty Then
+        If Not _isSaved Then _isSaved = ValidateAndSave()
+        If _isSaved Then
             Dim reportPath As String = StringTable.GetString109()
 
             CustomerRepository.ReportQuery = StringTable.GetString876()
@@ -173,7 +173,7 @@ Partial Public Class InvoiceForm
                 Case 5
                     reportPath = Application.StartupPath & StringTable.GetString883()
             End Select
-            ' The chosen view index is stored so that OnViewSelectionChanged reopens the same
+            ' The chosen view index is stored so that OnOkButtonClick reopens the same
             ' layout.
             ConfigStore.Save(StringTable.GetString884(), viewIndex.ToString)
             CustomerRepository.PrintReport(reportPath, reportName, Nothing)
@@ -194,8 +194,8 @@ Partial Public Class InvoiceForm
         LoadView(3)
     End Sub
 
-    Private Sub OnResetCacheClick(sender As Object, e As EventArgs) Handles PrintMenu.Click
-        _isDirty = False
+    Private Sub OnPrintMenuClick(sender As Object, e As EventArgs) Handles PrintMenu.Click
+        _isSaved = False
     End Sub
 
     Private Sub OnLoadView4Click(sender As Object, e As EventArgs) Handles PrintCustom3Menu.Click
@@ -206,15 +206,15 @@ Partial Public Class InvoiceForm
         LoadView(5)
     End Sub
 
-    Private Sub OnExportTotalsClick(sender As Object, e As EventArgs) Handles PrintReceiptMenu.Click
-        If Not _isDirty Then _isDirty = ValidateAndSave()
-        If _isDirty Then
+    Private Sub OnPrintReceiptClick(sender As Object, e As EventArgs) Handles PrintReceiptMenu.Click
+        If Not _isSaved Then _isSaved = ValidateAndSave()
+        If _isSaved Then
             CustomerRepository.ReportQuery = StringTable.GetString876()
             Dim reportName As String = StringTable.GetString885()
             CustomerRepository.PrintReport(Application.StartupPath & StringTable.GetString886(), reportName, Nothing)
         End If
     End Sub
-    Private Sub OnViewSelectionChanged(sender As Object, e As EventArgs) Handles OkButton.Click
+    Private Sub OnOkButtonClick(sender As Object, e As EventArgs) Handles OkButton.Click
 
         Dim savedView As String = ConfigStore.Load(StringTable.GetString884())
         ' When nothing is stored, view 0 is used.
@@ -227,9 +227,9 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Sub OnRefreshLayout(sender As Object, e As EventArgs) Handles NewButton.Click
+    Private Sub OnNewButtonClick(sender As Object, e As EventArgs) Handles NewButton.Click
         ' The form is rebuilt from scratch, so the load logic runs again and resets the fields it
-        ' sets, including _isDirty. The controls taken off are disposed.
+        ' sets, including _isSaved. The controls taken off are disposed.
         Dim oldControls As Control() = Me.Controls.Cast(Of Control)().ToArray()
         Me.Controls.Clear()
         For Each oldControl As Control In oldControls
@@ -237,16 +237,16 @@ Partial Public Class InvoiceForm
         Next
         InitializeComponent()
         OnFormLoad(sender, e)
-        RunCommandAsync(sender, e)
+        LoadDefaultsAsync(sender, e)
         Me.Refresh()
 
     End Sub
 
-    Private Sub OnBackupClick(sender As Object, e As EventArgs) Handles Me.Closed
+    Private Sub CloseDatabaseOnClosed(sender As Object, e As EventArgs) Handles Me.Closed
         CustomerRepository.Reset()
     End Sub
 
-    Private Async Sub RefreshDataAsync(needsDialog As Boolean)
+    Private Async Sub CheckForUpdateAsync(needsDialog As Boolean)
         ' The second check and the dialog run only when the first check fails and needsDialog is
         ' True.
         If Not (Await AsyncData.CheckUpdateAsync()) AndAlso needsDialog Then
@@ -257,7 +257,7 @@ Partial Public Class InvoiceForm
         End If
     End Sub
 
-    Private Async Sub RunCommandAsync(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Async Sub LoadDefaultsAsync(sender As Object, e As EventArgs) Handles MyBase.Load
         Await AsyncData.CheckUpdateAsync(CustomerRepository.UpdateAddress, CustomerRepository.UpdateAvailable)
         ' _isLoaded keeps this dialog to once per form instance.
         If CustomerRepository.UpdateAvailable And Not _isLoaded Then
@@ -265,14 +265,14 @@ Partial Public Class InvoiceForm
             My.Forms.PrintForm.Dispose()
             _isLoaded = True
         End If
-        _currentUser = CustomerRepository.DefaultFormatId(_connectionString)
-        SelectNumber(_currentUser)
+        _formatId = CustomerRepository.DefaultFormatId(_documentKey)
+        SelectNumber(_formatId)
         SaleNoteBox.Text = AppSettings.DefaultNote
         VatBox.Amount = AppSettings.DefaultVatRate
         TaxIncludedCheckBox.Checked = AppSettings.VatIncluded
         ' Cleared after defaults are loaded, so the first print or export always validates and
         ' saves.
-        _isDirty = False
+        _isSaved = False
         ' The first-run help opens until this setting holds the StringTable.GetString169 value.
         If ConfigStore.Load(StringTable.GetString168()) <> StringTable.GetString169() Then
             HelpMenu.Select()

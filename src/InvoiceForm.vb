@@ -53,7 +53,7 @@ Partial Public Class InvoiceForm
     ''' Until it is assigned, this holds Date's default of 1 January 0001 rather than today.
     ''' </summary>
     Dim _saleDate As Date
-    Dim _isDirty As Boolean
+    Dim _isSaved As Boolean
     ''' <summary>
     ''' Until they are assigned, these String fields hold Nothing, not an empty string.
     ''' </summary>
@@ -63,14 +63,14 @@ Partial Public Class InvoiceForm
 
     Dim _itemTable As DataTable
     ''' <summary>
-    ''' Field initializers run after MyBase.New and before InitializeComponent, so the connection
-    ''' string is read once per form instance, before any control exists.
+    ''' Field initializers run after MyBase.New and before InitializeComponent, so the document
+    ''' key is read once per form instance, before any control exists.
     ''' </summary>
-    Private _connectionString As String = App.Resources.StringTable.GetString712()
-    Dim _currentUser As String
-    Dim _dueDays As Integer
-    Dim _customerName As String
-    Dim _deliveryAddress As String
-    Dim _customerPo As String
-    Dim _labelSuffix As String
+    Private _documentKey As String = App.Resources.StringTable.GetString712()
+    Dim _formatId As String
+    Dim _counter As Integer
+    Dim _prefixTemplate As String
+    Dim _numberPattern As String
+    Dim _codePrefix As String
+    Dim _codeSuffix As String
 End Class
