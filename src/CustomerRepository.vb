@@ -21,7 +21,7 @@ Public Module CustomerRepository
     ''' Opens the database file named in the settings, or data.db in the product's folder under
     ''' the user's application data, and creates a missing file from schema.sql.
     ''' </summary>
-    Public Sub Process()
+    Public Sub OpenDatabase()
         Reset()
         DatabasePath = ConfigStore.Load("DatabasePath")
         If DatabasePath = "" Then DatabasePath = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.ProductName, "data.db")
@@ -115,20 +115,20 @@ Public Module CustomerRepository
     ''' <summary>
     ''' Loads code format id of a document key and builds the next code from it for a date.
     ''' </summary>
-    Public Sub Process(key As String, id As String, ByRef template As String, ByRef pattern As String, ByRef counter As Integer, saleDate As Date, ByRef prefix As String, ByRef suffix As String, ByRef code As String)
+    Public Sub LoadCodeFormat(key As String, id As String, ByRef template As String, ByRef pattern As String, ByRef counter As Integer, saleDate As Date, ByRef prefix As String, ByRef suffix As String, ByRef code As String)
         Dim format As DataRow = GetTable("SELECT * FROM codeformat WHERE DocKey=@p0 AND FormatID=@p1", key, id).Rows(0)
         template = format("Prefix").ToString
         pattern = format("Pattern").ToString
         suffix = format("Suffix").ToString
         counter = CInt(format("Counter"))
-        Process(template, pattern, saleDate, prefix, suffix, counter, code)
+        BuildCode(template, pattern, saleDate, prefix, suffix, counter, code)
     End Sub
 
     ''' <summary>
     ''' The prefix is the date in the prefix's date format; the code joins it to the counter
     ''' plus one in the pattern and the suffix.
     ''' </summary>
-    Public Sub Process(template As String, pattern As String, saleDate As Date, ByRef prefix As String, suffix As String, counter As Integer, ByRef code As String)
+    Public Sub BuildCode(template As String, pattern As String, saleDate As Date, ByRef prefix As String, suffix As String, counter As Integer, ByRef code As String)
         prefix = Format(saleDate, template)
         code = prefix & Format(counter + 1, pattern) & suffix
     End Sub
@@ -136,7 +136,7 @@ Public Module CustomerRepository
     ''' <summary>
     ''' A discount typed with one trailing character such as "10%": 10 % is the rate 0.1.
     ''' </summary>
-    Public Function Process(value As String) As Decimal
+    Public Function ParseDiscount(value As String) As Decimal
         Return CDec(Strings.Left(value, value.Length - 1)) / 100D
     End Function
 

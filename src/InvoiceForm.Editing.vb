@@ -69,14 +69,14 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub SelectNumber(selected As String)
-        CustomerRepository.Process(_documentKey, selected, _prefixTemplate, _numberPattern, _counter, SaleDatePicker.Value, _codePrefix, _codeSuffix, SaleCodeBox.Text)
+        CustomerRepository.LoadCodeFormat(_documentKey, selected, _prefixTemplate, _numberPattern, _counter, SaleDatePicker.Value, _codePrefix, _codeSuffix, SaleCodeBox.Text)
         FindNextNumber()
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         CheckForUpdateAsync(False)
         CustomerRepository.VersionText = StringTable.GetString830() & My.Application.Info.Version.ToString()
-        CustomerRepository.Process()
+        CustomerRepository.OpenDatabase()
 
         If CustomerRepository.DbVersion < StringTable.GetString831() Then
             _query = StringTable.GetString832()
@@ -128,7 +128,7 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub ResetNumbering(sender As Object, e As EventArgs) Handles SaleDatePicker.ValueChanged
-        CustomerRepository.Process(_prefixTemplate, _numberPattern, SaleDatePicker.Value, _codePrefix, _codeSuffix, _counter, SaleCodeBox.Text)
+        CustomerRepository.BuildCode(_prefixTemplate, _numberPattern, SaleDatePicker.Value, _codePrefix, _codeSuffix, _counter, SaleCodeBox.Text)
         _isSaved = False
     End Sub
 
@@ -265,7 +265,7 @@ Partial Public Class InvoiceForm
             Else
                 ' The discount column may hold a value that only passed validation after its
                 ' last character was dropped. Such a value is converted here, not by CDec.
-                ItemGrid(StringTable.GetString725(), e.RowIndex).Value = CustomerRepository.Process(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)
+                ItemGrid(StringTable.GetString725(), e.RowIndex).Value = CustomerRepository.ParseDiscount(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)
             End If
             ' The discount amount is the price times the rate. A price of 10 at 0.2 gives 2.
             ItemGrid(StringTable.GetString727(), e.RowIndex).Value = CDec(ItemGrid(StringTable.GetString723(), e.RowIndex).Value) * CDec(ItemGrid(StringTable.GetString725(), e.RowIndex).Value)

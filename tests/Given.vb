@@ -16,7 +16,7 @@ Friend Module Given
         Next
         ConfigStore.Save("DatabasePath", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".db"))
         If tutorialSeen Then ConfigStore.Save(StringTable.GetString168(), StringTable.GetString169())
-        CustomerRepository.Process()
+        CustomerRepository.OpenDatabase()
     End Sub
 
     Friend Function Customer(name As String, address As String, dueDays As Integer) As String

@@ -64,7 +64,7 @@ Public Class MaintenanceTests
                    Given.Customer("Toko Satu", "", 7)
                    AppMaintenance.ResetDatabase()
                    Assert.False(IO.File.Exists(CustomerRepository.DatabasePath))
-                   CustomerRepository.Process()
+                   CustomerRepository.OpenDatabase()
                    Assert.Equal(0, Customers())
                End Sub)
     End Sub
