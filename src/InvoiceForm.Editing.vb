@@ -148,9 +148,9 @@ Partial Public Class InvoiceForm
         My.Forms.CustomerListForm.Dispose()
     End Sub
 
-    Private Sub EditRowOnCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellClick
+    Private Sub PickProductOnCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles ItemGrid.CellClick
         Dim price As Decimal
-        Dim category As String = StringTable.GetString109()
+        Dim unit As String = StringTable.GetString109()
         Dim discount, discountAmount As Decimal
 
         If ItemGrid.Columns(e.ColumnIndex).Name = StringTable.GetString719() Then
@@ -175,8 +175,8 @@ Partial Public Class InvoiceForm
             ' fresh instance with default values.
             My.Forms.ItemListForm.Dispose()
 
-            AppSettings.Lookup(ItemGrid(StringTable.GetString589(), ItemGrid.CurrentRow.Index).Value.ToString(), StringTable.GetString109(), StringTable.GetString109(), category, price, discount, discountAmount)
-            ItemGrid(StringTable.GetString592(), ItemGrid.CurrentRow.Index).Value = category
+            AppSettings.Lookup(ItemGrid(StringTable.GetString589(), ItemGrid.CurrentRow.Index).Value.ToString(), StringTable.GetString109(), StringTable.GetString109(), unit, price, discount, discountAmount)
+            ItemGrid(StringTable.GetString592(), ItemGrid.CurrentRow.Index).Value = unit
             ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value = price
             ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value = discount
             ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value = discountAmount
@@ -194,10 +194,10 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub ValidateCell(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles ItemGrid.CellValidating
-        Dim code As String
-        Dim itemName As String = StringTable.GetString109()
+        Dim productId As String
+        Dim productCode As String = StringTable.GetString109()
+        Dim description As String = StringTable.GetString109()
         Dim unit As String = StringTable.GetString109()
-        Dim category As String = StringTable.GetString109()
         Dim price, discount, discountAmount As Decimal
         Dim columnName As String = ItemGrid.Columns(e.ColumnIndex).Name
 
@@ -216,22 +216,22 @@ Partial Public Class InvoiceForm
                 End If
             End If
         ElseIf columnName = StringTable.GetString590() AndAlso _isEditing Then
-            code = AppSettings.Lookup(e.FormattedValue.ToString())
+            productId = AppSettings.Lookup(e.FormattedValue.ToString())
             ' An unknown name keeps the cell in edit mode instead of leaving the row with no
             ' code.
-            If code = StringTable.GetString109() Then
+            If productId = StringTable.GetString109() Then
                 e.Cancel = True
                 Return
             End If
-            AppSettings.Lookup(code, itemName, unit, category, price, discount, discountAmount)
-            ItemGrid(StringTable.GetString589(), ItemGrid.CurrentRow.Index).Value = code
-            ItemGrid(StringTable.GetString590(), ItemGrid.CurrentRow.Index).Value = itemName
-            ItemGrid(StringTable.GetString720(), ItemGrid.CurrentRow.Index).Value = unit
+            AppSettings.Lookup(productId, productCode, description, unit, price, discount, discountAmount)
+            ItemGrid(StringTable.GetString589(), ItemGrid.CurrentRow.Index).Value = productId
+            ItemGrid(StringTable.GetString590(), ItemGrid.CurrentRow.Index).Value = productCode
+            ItemGrid(StringTable.GetString720(), ItemGrid.CurrentRow.Index).Value = description
             ' The quantity defaults to 1 only when empty. A quantity already typed is kept.
             If IsNothing(ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value) Then
                 ItemGrid(StringTable.GetString721(), ItemGrid.CurrentRow.Index).Value = 1
             End If
-            ItemGrid(StringTable.GetString592(), ItemGrid.CurrentRow.Index).Value = category
+            ItemGrid(StringTable.GetString592(), ItemGrid.CurrentRow.Index).Value = unit
             ItemGrid(StringTable.GetString723(), ItemGrid.CurrentRow.Index).Value = price
             ItemGrid(StringTable.GetString725(), ItemGrid.CurrentRow.Index).Value = discount
             ItemGrid(StringTable.GetString727(), ItemGrid.CurrentRow.Index).Value = discountAmount
@@ -283,8 +283,8 @@ Partial Public Class InvoiceForm
     End Sub
 
     Private Sub PaintCenteredIcon(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles ItemGrid.CellPainting
-        ' Row −1 is the header, and only column 1 gets the icon.
-        If e.RowIndex >= 0 AndAlso e.ColumnIndex = 1 Then
+        ' Row −1 is the header, and only the button column gets the icon.
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex = ButtonColumn.Index Then
             ' The default cell is painted first and the icon is drawn over it. Handled stops a
             ' second default paint.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
