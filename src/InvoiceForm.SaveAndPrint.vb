@@ -259,11 +259,11 @@ Partial Public Class InvoiceForm
 
     Private Async Sub LoadDefaultsAsync(sender As Object, e As EventArgs) Handles MyBase.Load
         Await AsyncData.CheckUpdateAsync(CustomerRepository.UpdateAddress, CustomerRepository.UpdateAvailable)
-        ' _isLoaded keeps this dialog to once per form instance.
-        If CustomerRepository.UpdateAvailable And Not _isLoaded Then
+        ' _updateShown keeps this dialog to once per form instance.
+        If CustomerRepository.UpdateAvailable And Not _updateShown Then
             My.Forms.PrintForm.ShowDialog()
             My.Forms.PrintForm.Dispose()
-            _isLoaded = True
+            _updateShown = True
         End If
         _formatId = CustomerRepository.DefaultFormatId(_documentKey)
         SelectNumber(_formatId)

@@ -43,7 +43,7 @@ Partial Public Class InvoiceForm
 
 #End Region
 
-    Dim _isLoaded As Boolean = False
+    Dim _updateShown As Boolean
     ''' <summary>
     ''' Starts at 0 until it is assigned.
     ''' </summary>
