@@ -44,19 +44,8 @@ Partial Public Class InvoiceForm
 #End Region
 
     Dim _updateShown As Boolean
-    ''' <summary>
-    ''' Starts at 0 until it is assigned.
-    ''' </summary>
     Dim _rowCount As Integer
-
-    ''' <summary>
-    ''' Until it is assigned, this holds Date's default of 1 January 0001 rather than today.
-    ''' </summary>
-    Dim _saleDate As Date
     Dim _isSaved As Boolean
-    ''' <summary>
-    ''' Until they are assigned, these String fields hold Nothing, not an empty string.
-    ''' </summary>
     Dim _currentRecordId As String
     Dim _isEditing As Boolean
     Dim _query As String
